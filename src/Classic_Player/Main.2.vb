@@ -8,24 +8,24 @@ Partial Public Class Main
 
     Dim songSelect As Integer
     Private Repeat As Boolean
-    Private ListBox2 As ListBox
     Private Muted As Boolean
+    Private Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As Integer) As Integer
 
 #Region "Menu Initializer"
 
     Private Sub Minimalistic_View_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' A height of 482 shows the playlist panel and 268 hides it. The width is 266 in both.
-        If MinimalisticToolStripMenuItem.Checked Then
+        If mu_window.Checked Then
             Me.Size = New Size(266, 482)
-            PlaylistPanel.Visible = True
+            GroupBox1.Visible = True
         Else
             Me.Size = New Size(266, 268)
-            PlaylistPanel.Visible = False
+            GroupBox1.Visible = False
         End If
     End Sub
 
     Private Sub AlwaysOnTopToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If AlwaysOnTopToolStripMenuItem.Checked Then
+        If mu_ra.Checked Then
             Me.TopMost = True
         Else
             Me.TopMost = False
@@ -38,17 +38,17 @@ Partial Public Class Main
     Private Sub Timer7_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             If AxWindowsMediaPlayer1.currentMedia Is Nothing Then
-                Timer1.Enabled = False
-                ProgBar.Enabled = False
+                timerSeekBar.Enabled = False
+                sSeekBar.Enabled = False
             Else
-                Timer1.Enabled = True
-                ProgBar.Enabled = True
-                ProgBar.Maximum = AxWindowsMediaPlayer1.currentMedia.duration()
+                timerSeekBar.Enabled = True
+                sSeekBar.Enabled = True
+                sSeekBar.Maximum = AxWindowsMediaPlayer1.currentMedia.duration()
                 ' Maximum is set before Value because a ProgressBar throws when Value goes past
                 ' Maximum. Both are in whole seconds, so a 215.4 s track gives Maximum 215.
-                ProgBar.Value = AxWindowsMediaPlayer1.Ctlcontrols.currentPosition
-                txtcurtime.Text = AxWindowsMediaPlayer1.Ctlcontrols.currentPositionString
-                txtmaxtime.Text = AxWindowsMediaPlayer1.currentMedia.durationString
+                sSeekBar.Value = AxWindowsMediaPlayer1.Ctlcontrols.currentPosition
+                lblSonginfo.Text = AxWindowsMediaPlayer1.Ctlcontrols.currentPositionString
+                lblTimeCount.Text = AxWindowsMediaPlayer1.currentMedia.durationString
             End If
         Catch ex As Exception
             'nothing :)
@@ -56,23 +56,23 @@ Partial Public Class Main
         ' Runs outside the Try so the "Stopped" text is still set when the block above threw.
         ' State 1 is Stopped, as in the PlayStateChange mapping.
         If AxWindowsMediaPlayer1.playState = 1 Then
-            txtcurtime.Text = "Stopped"
+            lblSonginfo.Text = "Stopped"
         End If
     End Sub
 
     Private Sub ProgBar_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        ' Timer1 is held off while the bar is pressed and re-enabled on release.
-        Timer1.Enabled = False
+        ' timerSeekBar is held off while the bar is pressed and re-enabled on release.
+        timerSeekBar.Enabled = False
     End Sub
 
     Private Sub ProgBar_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Timer1.Enabled = True
+        timerSeekBar.Enabled = True
     End Sub
 
     Private Sub ProgBar_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         ' The bar value is in seconds, the same unit as currentPosition, so it can seek directly.
-        AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = ProgBar.Value
-        Timer1.Enabled = True
+        AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = sSeekBar.Value
+        timerSeekBar.Enabled = True
     End Sub
 #End Region
 
@@ -80,14 +80,14 @@ Partial Public Class Main
 
     Private Sub btnprev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            If ListBox1.SelectedIndex > 0 Then
-                ListBox1.SelectedIndex = ListBox1.SelectedIndex - 1
-                Dim Index% = ListBox1.SelectedIndex
-                ListBox2.SelectedIndex = Index%
-                ' ListBox2 must stay aligned index for index with ListBox1, because the path
-                ' played is read from ListBox2 at the visible selection's index.
-                AxWindowsMediaPlayer1.URL = ListBox2.SelectedItem
-                Timer1.Enabled = True
+            If lbPlaylist.SelectedIndex > 0 Then
+                lbPlaylist.SelectedIndex = lbPlaylist.SelectedIndex - 1
+                Dim Index% = lbPlaylist.SelectedIndex
+                lbxRre.SelectedIndex = Index%
+                ' lbxRre must stay aligned index for index with lbPlaylist, because the path
+                ' played is read from lbxRre at the visible selection's index.
+                AxWindowsMediaPlayer1.URL = lbxRre.SelectedItem
+                timerSeekBar.Enabled = True
             End If
         Catch ex As Exception
             Exit Sub
@@ -98,27 +98,27 @@ Partial Public Class Main
         Try
             ' On the last item, index + 1 is past the end and the setter throws. The catch leaves
             ' the current track playing.
-            ListBox1.SelectedIndex = ListBox1.SelectedIndex + 1
-            Dim Index% = ListBox1.SelectedIndex
-            ListBox2.SelectedIndex = Index%
-            AxWindowsMediaPlayer1.URL = ListBox2.SelectedItem
-            Timer1.Enabled = True
+            lbPlaylist.SelectedIndex = lbPlaylist.SelectedIndex + 1
+            Dim Index% = lbPlaylist.SelectedIndex
+            lbxRre.SelectedIndex = Index%
+            AxWindowsMediaPlayer1.URL = lbxRre.SelectedItem
+            timerSeekBar.Enabled = True
         Catch ex As Exception
             Exit Sub
         End Try
     End Sub
 
     Private Sub ExitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If ConfirmOnExitToolStripMenuItem.Checked = True Then
+        If mu_wa.Checked = True Then
             Dim result As MsgBoxResult = MsgBox("Are You Sure You Want To Exit?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Exit?")
             If result = vbYes Then
                 ' The tray icon is hidden before Close so it does not stay in the notification
                 ' area after exit.
-                NotifyIcon1.Visible = False
+                CPNotifyIcon.Visible = False
                 Me.Close()
             End If
         Else
-            NotifyIcon1.Visible = False
+            CPNotifyIcon.Visible = False
             Me.Close()
         End If
     End Sub
@@ -128,10 +128,10 @@ Partial Public Class Main
     End Sub
 
     Private Sub ListBox1_MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        songSelect = ListBox1.Items.Count
-        If songSelect > 0 And ListBox1.SelectedIndex > -1 Then
-            Dim Index% = ListBox1.SelectedIndex
-            ListBox2.SelectedIndex = Index%
+        songSelect = lbPlaylist.Items.Count
+        If songSelect > 0 And lbPlaylist.SelectedIndex > -1 Then
+            Dim Index% = lbPlaylist.SelectedIndex
+            lbxRre.SelectedIndex = Index%
             Try
                 ' Shows the path of the player's current media. When nothing is loaded,
                 ' currentMedia is Nothing and the catch shows the error box.
@@ -170,75 +170,75 @@ Partial Public Class Main
         ' raw number.
         Select Case e.newState
             Case 0
-                lblStatus.Text = "Undefined"
+                ToolStripStatusLabel2.Text = "Undefined"
             Case 1
-                lblStatus.Text = "Stopped"
+                ToolStripStatusLabel2.Text = "Stopped"
             Case 2
-                lblStatus.Text = "Paused"
+                ToolStripStatusLabel2.Text = "Paused"
             Case 3
-                lblStatus.Text = "Playing"
+                ToolStripStatusLabel2.Text = "Playing"
             Case 4
-                lblStatus.Text = "ScanForward"
+                ToolStripStatusLabel2.Text = "ScanForward"
             Case 5
-                lblStatus.Text = "ScanReverse"
+                ToolStripStatusLabel2.Text = "ScanReverse"
             Case 6
-                lblStatus.Text = "Buffering"
+                ToolStripStatusLabel2.Text = "Buffering"
             Case 7
-                lblStatus.Text = "Waiting"
+                ToolStripStatusLabel2.Text = "Waiting"
             Case 8
-                lblStatus.Text = "MediaEnded"
+                ToolStripStatusLabel2.Text = "MediaEnded"
             Case 9
-                lblStatus.Text = "Transition"
+                ToolStripStatusLabel2.Text = "Transition"
             Case 10
-                lblStatus.Text = "Ready"
+                ToolStripStatusLabel2.Text = "Ready"
             Case 11
-                lblStatus.Text = "Reconnecting"
+                ToolStripStatusLabel2.Text = "Reconnecting"
             Case 12
-                lblStatus.Text = "Last"
+                ToolStripStatusLabel2.Text = "Last"
             Case Else
-                lblStatus.Text = "Unknown Value:" + e.newState.ToString()
+                ToolStripStatusLabel2.Text = "Unknown Value:" + e.newState.ToString()
 
         End Select
     End Sub
 
     Private Sub btnplay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        btnPauseSong.Enabled = True
-        ChangeSongTimer.Enabled = True
+        btnPause.Enabled = True
+        timerPlayer.Enabled = True
         btnStop.Enabled = True
-        songSelect = ListBox1.Items.Count
+        songSelect = lbPlaylist.Items.Count
         ' Needs a non-empty list and a selection. Otherwise only the button states change.
-        If songSelect > 0 And ListBox1.SelectedIndex > -1 Then
+        If songSelect > 0 And lbPlaylist.SelectedIndex > -1 Then
             ' State 2 is Paused, so play() resumes from the current position. Any other state
             ' reassigns URL, which loads the selected track from its start.
             If AxWindowsMediaPlayer1.playState = 2 Then
                 AxWindowsMediaPlayer1.Ctlcontrols.play()
-                btnPlaySong.Enabled = True
+                btnNext.Enabled = True
                 btnPause.Enabled = True
             Else
-                Dim Index% = ListBox1.SelectedIndex
-                ListBox2.SelectedIndex = Index%
-                AxWindowsMediaPlayer1.URL = ListBox2.SelectedItem
-                btnPlaySong.Enabled = True
-                Timer1.Enabled = True
+                Dim Index% = lbPlaylist.SelectedIndex
+                lbxRre.SelectedIndex = Index%
+                AxWindowsMediaPlayer1.URL = lbxRre.SelectedItem
+                btnNext.Enabled = True
+                timerSeekBar.Enabled = True
             End If
         End If
     End Sub
 
     Private Sub btnpause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         AxWindowsMediaPlayer1.Ctlcontrols.pause()
-        btnPlaySong.Enabled = True
-        ChangeSongTimer.Enabled = False
+        btnNext.Enabled = True
+        timerPlayer.Enabled = False
         btnPause.Enabled = True
         btnPlay.Enabled = True
-        btnFF.Enabled = True
+        btnFar.Enabled = True
     End Sub
 
     Private Sub btnstop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         AxWindowsMediaPlayer1.Ctlcontrols.stop()
-        ChangeSongTimer.Enabled = False
+        timerPlayer.Enabled = False
         btnPause.Enabled = False
-        btnPauseSong.Enabled = False
-        btnPlaySong.Enabled = False
+        btnPause.Enabled = False
+        btnNext.Enabled = False
     End Sub
 
 #End Region
@@ -248,11 +248,11 @@ Partial Public Class Main
         Try
             ' Same step as btnnext. Past the last item the setter throws and the catch ends the
             ' tick with nothing changed.
-            ListBox1.SelectedIndex = ListBox1.SelectedIndex + 1
-            Dim Index% = ListBox1.SelectedIndex
-            ListBox2.SelectedIndex = Index%
-            AxWindowsMediaPlayer1.URL = ListBox2.SelectedItem
-            Timer1.Enabled = True
+            lbPlaylist.SelectedIndex = lbPlaylist.SelectedIndex + 1
+            Dim Index% = lbPlaylist.SelectedIndex
+            lbxRre.SelectedIndex = Index%
+            AxWindowsMediaPlayer1.URL = lbxRre.SelectedItem
+            timerSeekBar.Enabled = True
         Catch ex As Exception
             Exit Sub
         End Try
@@ -261,12 +261,12 @@ Partial Public Class Main
     Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             ' The > 0 guard keeps the first item from stepping to index -1.
-            If ListBox1.SelectedIndex > 0 Then
-                ListBox1.SelectedIndex = ListBox1.SelectedIndex - 1
-                Dim Index% = ListBox1.SelectedIndex
-                ListBox2.SelectedIndex = Index%
-                AxWindowsMediaPlayer1.URL = ListBox2.SelectedItem
-                Timer1.Enabled = True
+            If lbPlaylist.SelectedIndex > 0 Then
+                lbPlaylist.SelectedIndex = lbPlaylist.SelectedIndex - 1
+                Dim Index% = lbPlaylist.SelectedIndex
+                lbxRre.SelectedIndex = Index%
+                AxWindowsMediaPlayer1.URL = lbxRre.SelectedItem
+                timerSeekBar.Enabled = True
             End If
         Catch ex As Exception
             Exit Sub
@@ -285,7 +285,7 @@ Partial Public Class Main
         AxWindowsMediaPlayer1.Ctlcontrols.fastForward()
         btnPause.Enabled = False
         btnPlay.Enabled = False
-        btnFF.Enabled = False
+        btnFar.Enabled = False
     End Sub
 
     Private Sub btnRW_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -303,14 +303,14 @@ Partial Public Class Main
             MuteToolStripMenuItem3.Checked = True
             VolDown.Enabled = False
             VolUp.Enabled = False
-            TrackVolume.Enabled = False
+            tSeekBar.Enabled = False
             Muted = True
         Else
             AxWindowsMediaPlayer1.settings.mute = False
             MuteToolStripMenuItem3.Checked = False
             VolDown.Enabled = True
             VolUp.Enabled = True
-            TrackVolume.Enabled = True
+            tSeekBar.Enabled = True
             Muted = False
         End If
 
@@ -323,15 +323,15 @@ Partial Public Class Main
     Private Sub btnUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' The volume is read back from the player instead of reusing the computed value, so the
         ' slider always shows what the player holds.
-        AxWindowsMediaPlayer1.settings.volume = TrackVolume.Value + 10
-        TrackVolume.Value = AxWindowsMediaPlayer1.settings.volume
-        ToolStripStatusLabel3.Text = TrackVolume.Value & "%"
+        AxWindowsMediaPlayer1.settings.volume = tSeekBar.Value + 10
+        tSeekBar.Value = AxWindowsMediaPlayer1.settings.volume
+        lblPlayMode.Text = tSeekBar.Value & "%"
     End Sub
 
     Private Sub btndown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        AxWindowsMediaPlayer1.settings.volume = TrackVolume.Value - 10
-        TrackVolume.Value = AxWindowsMediaPlayer1.settings.volume
-        ToolStripStatusLabel3.Text = TrackVolume.Value & "%"
+        AxWindowsMediaPlayer1.settings.volume = tSeekBar.Value - 10
+        tSeekBar.Value = AxWindowsMediaPlayer1.settings.volume
+        lblPlayMode.Text = tSeekBar.Value & "%"
     End Sub
 
 #End Region
@@ -349,7 +349,7 @@ Partial Public Class Main
                 ' DoEvents below pumps messages during the loop. Disabling the form keeps clicks
                 ' from re-entering handlers until every file is added.
                 Me.Enabled = False
-                ListBox1.SuspendLayout()
+                lbPlaylist.SuspendLayout()
                 ' UBound gives the last index, not the count, so the For loop is inclusive. Three
                 ' files run cnt 0 to 2.
                 Dim _lastindcount% = UBound(OpenFileDialog1.FileNames)
@@ -359,7 +359,7 @@ Partial Public Class Main
                     AddMusicToListBox(OpenFileDialog1.FileNames(cnt))
                     Application.DoEvents()
                 Next cnt
-                ListBox1.ResumeLayout()
+                lbPlaylist.ResumeLayout()
                 Me.Enabled = True
             End If
         End If
@@ -391,7 +391,7 @@ Partial Public Class Main
 
     Private Sub ShuffleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            Call Shuffle(ListBox1)
+            Call Shuffle(lbPlaylist)
         Catch ex As Exception
             Exit Sub
         End Try
@@ -402,20 +402,20 @@ Partial Public Class Main
 #Region "Misc. Functions"
 
     Private Sub btnaxe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        MsgBox("There Are " & ListBox1.Items.Count, MsgBoxStyle.Information, "Library")
+        MsgBox("There Are " & lbPlaylist.Items.Count, MsgBoxStyle.Information, "Library")
 
     End Sub
 
     Private Sub RepeatToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' ToolStripMenuItem3 and ToolStripMenuItem4 are kept opposite, so exactly one is checked.
-        If ToolStripMenuItem1.Checked Then
+        ' mu_tr and mu_rep are kept opposite, so exactly one is checked.
+        If mu_md.Checked Then
             Repeat = True
-            ToolStripMenuItem4.Checked = False
-            ToolStripMenuItem3.Checked = True
+            mu_rep.Checked = False
+            mu_tr.Checked = True
         Else
             Repeat = False
-            ToolStripMenuItem3.Checked = False
-            ToolStripMenuItem4.Checked = True
+            mu_tr.Checked = False
+            mu_rep.Checked = True
         End If
     End Sub
 
@@ -425,12 +425,12 @@ Partial Public Class Main
 
     Private Sub ListViewToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Exactly one of the list and list views is visible at a time.
-        If ToolStripMenuItem6.Checked = True Then
-            ListBox1.Visible = False
-            ListView1.Visible = True
+        If mu_pvd.Checked = True Then
+            lbPlaylist.Visible = False
+            pictureBox.Visible = True
         Else
-            ListBox1.Visible = True
-            ListView1.Visible = False
+            lbPlaylist.Visible = True
+            pictureBox.Visible = False
         End If
     End Sub
 
@@ -438,15 +438,15 @@ Partial Public Class Main
 
 #Region "Click to minimize, click to restore"
     Private Sub IconClickToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If IconClickToolStripMenuItem.Checked = True Then
+        If mu_ma.Checked = True Then
             ' Acts only if the form is already minimized when the option is checked.
             If WindowState = FormWindowState.Minimized Then
                 Me.Hide()
-                NotifyIcon1.Visible = True
-                NotifyIcon1.BalloonTipIcon = ToolTipIcon.Info
-                NotifyIcon1.BalloonTipTitle = "I am a Classic Music Player"
-                NotifyIcon1.BalloonTipText = "We'll stay here when minimized"
-                NotifyIcon1.ShowBalloonTip(1)
+                CPNotifyIcon.Visible = True
+                CPNotifyIcon.BalloonTipIcon = ToolTipIcon.Info
+                CPNotifyIcon.BalloonTipTitle = "I am a Classic Music Player"
+                CPNotifyIcon.BalloonTipText = "We'll stay here when minimized"
+                CPNotifyIcon.ShowBalloonTip(1)
             End If
         Else
         End If
@@ -457,13 +457,13 @@ Partial Public Class Main
             ' The form is shown before WindowState is reset, because the minimized check above
             ' depends on that state.
             Me.Show()
-            NotifyIcon1.Visible = False
+            CPNotifyIcon.Visible = False
             WindowState = FormWindowState.Normal
         End If
     End Sub
 
     Private Sub MiniModeToolStripMenuItem1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        My.Settings.mini = IconClickToolStripMenuItem.Checked
+        My.Settings.mini = mu_ma.Checked
     End Sub
 
     Private Sub Main_FormClosing(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -471,7 +471,7 @@ Partial Public Class Main
     End Sub
 
     Private Sub ConfirmOnExitToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        My.Settings.confirm = ConfirmOnExitToolStripMenuItem.Checked
+        My.Settings.confirm = mu_wa.Checked
     End Sub
 
     Private Sub ReadMeToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -492,9 +492,9 @@ Partial Public Class Main
             If AxWindowsMediaPlayer1.playState = 3 Then
                 ' NotifyIcon.Text is limited to 63 characters in .NET Framework, and longer text
                 ' throws. A long track name ends in the empty catch and keeps the old tooltip.
-                NotifyIcon1.Text = "Now Playing:" & vbNewLine & AxWindowsMediaPlayer1.currentMedia.name
+                CPNotifyIcon.Text = "Now Playing:" & vbNewLine & AxWindowsMediaPlayer1.currentMedia.name
             Else
-                NotifyIcon1.Text = "Stopped"
+                CPNotifyIcon.Text = "Stopped"
             End If
         Catch ex As Exception
 

@@ -9,20 +9,20 @@ Partial Public Class Main
     Private Sub ContextMenuStrip1_Opening(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Entries acting on the whole list need at least one item. On an empty list they are
         ' greyed out.
-        If ListBox1.Items.Count = 0 Then
-            SaveToolStripMenuItem.Enabled = False
-            RemoveAllToolStripMenuItem.Enabled = False
-            CleartListToolStripMenuItem.Enabled = False
+        If lbPlaylist.Items.Count = 0 Then
+            ToolStripMenuItem9.Enabled = False
+            ClearToolStripMenuItem.Enabled = False
+            ClearToolStripMenuItem.Enabled = False
         Else
-            SaveToolStripMenuItem.Enabled = True
-            RemoveAllToolStripMenuItem.Enabled = True
-            CleartListToolStripMenuItem.Enabled = True
+            ToolStripMenuItem9.Enabled = True
+            ClearToolStripMenuItem.Enabled = True
+            ClearToolStripMenuItem.Enabled = True
         End If
         ' Entries acting on a single item need a selection. A list with items but nothing selected
         ' keeps Save and both clear entries enabled while these stay off.
-        If ListBox1.SelectedItems.Count = 0 Then
+        If lbPlaylist.SelectedItems.Count = 0 Then
             PlayToolStripMenuItem.Enabled = False
-            RemoveThisToolStripMenuItem.Enabled = False
+            RemoveToolStripMenuItem.Enabled = False
             ChangeArtworkToolStripMenuItem.Enabled = False
             OpenContainingLocationToolStripMenuItem.Enabled = False
             MarkAsPlayedToolStripMenuItem.Enabled = False
@@ -45,7 +45,7 @@ Partial Public Class Main
             ' One or more selected items enables all of these alike, whatever rows are selected
             ' and however many.
             PlayToolStripMenuItem.Enabled = True
-            RemoveThisToolStripMenuItem.Enabled = True
+            RemoveToolStripMenuItem.Enabled = True
             ChangeArtworkToolStripMenuItem.Enabled = True
             OpenContainingLocationToolStripMenuItem.Enabled = True
             MarkAsPlayedToolStripMenuItem.Enabled = True

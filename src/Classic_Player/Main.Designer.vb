@@ -1,6 +1,22 @@
 Namespace Classic_Player
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Main
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -105,6 +121,49 @@ Partial Class Main
         Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel
         Me.ToolStripStatusLabel2 = New System.Windows.Forms.ToolStripStatusLabel
         Me.AxWindowsMediaPlayer1 = New AxWMPLib.AxWindowsMediaPlayer
+        Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog
+        Me.MiniMode = New System.Windows.Forms.Label
+        Me.VolUp = New System.Windows.Forms.ToolStripMenuItem
+        Me.VolDown = New System.Windows.Forms.ToolStripMenuItem
+        Me.MuteToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem
+        Me.SearchToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.StatsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ReadMeToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.VViideosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ViideosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CloseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CloseToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ShuffleToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.RepeatToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ReverseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.FullscreenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ExitFullscreenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.InformationExtractorToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PreviousPlaylistToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SkipBackwardsToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ShowDialogs5ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.HideWindowToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.PlayToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ChangeArtworkToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.OpenContainingLocationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.MarkAsPlayedToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.GoToBeginToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditMetadataToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PlayItemNextToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ViewInformationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.MergeWithNextToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.UndoChangesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CopyFilePathToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.MoveUpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.MoveDownToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PropertiesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ResetPlaybackTimesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ListTagsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.JumpToArtistToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.RenameToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ShuffleFromHereToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ItemsMenu.SuspendLayout()
         Me.MenuStrip1.SuspendLayout()
         CType(Me.tSeekBar, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -126,6 +185,7 @@ Partial Class Main
         Me.lbPlaylist.HorizontalScrollbar = True
         Me.lbPlaylist.ItemHeight = 14
         Me.lbPlaylist.Location = New System.Drawing.Point(12, 34)
+        Me.lbPlaylist.ContextMenuStrip = Me.ItemsMenu
         Me.lbPlaylist.Name = "lbPlaylist"
         Me.lbPlaylist.Size = New System.Drawing.Size(237, 116)
         Me.lbPlaylist.TabIndex = 1
@@ -381,7 +441,7 @@ Partial Class Main
         '
         'mu_pvd
         '
-        Me.mu_pvd.Enabled = False
+        Me.mu_pvd.CheckOnClick = True
         Me.mu_pvd.Name = "mu_pvdToolStripMenuItem"
         Me.mu_pvd.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
         Me.mu_pvd.Size = New System.Drawing.Size(202, 22)
@@ -389,7 +449,7 @@ Partial Class Main
         '
         'mu_Pla
         '
-        Me.mu_Pla.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mu_kb, Me.balToolStripMenuItem, Me.mu_use, Me.ToolStripSeparator13, Me.mu_next, Me.mu_kc, Me.ToolStripSeparator14, Me.mu_kp, Me.mu_jp, Me.ToolStripSeparator15, Me.mu_sh_2, Me.mu_ra_2, Me.ToolStripSeparator16, Me.mu_speed, Me.ToolStripSeparator19, Me.mu_pb})
+        Me.mu_Pla.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mu_kb, Me.balToolStripMenuItem, Me.mu_use, Me.ToolStripSeparator13, Me.mu_next, Me.mu_kc, Me.ToolStripSeparator14, Me.mu_kp, Me.mu_jp, Me.ToolStripSeparator15, Me.mu_sh_2, Me.mu_ra_2, Me.ToolStripSeparator16, Me.mu_speed, Me.ToolStripSeparator19, Me.mu_pb, Me.VolUp, Me.VolDown, Me.MuteToolStripMenuItem3})
         Me.mu_Pla.Name = "mu_PlaToolStripMenuItem"
         Me.mu_Pla.Size = New System.Drawing.Size(41, 20)
         Me.mu_Pla.Text = "Playback"
@@ -434,7 +494,6 @@ Partial Class Main
         '
         'mu_kc
         '
-        Me.mu_kc.Enabled = False
         Me.mu_kc.Name = "mu_kcToolStripMenuItem"
         Me.mu_kc.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.B), System.Windows.Forms.Keys)
         Me.mu_kc.Size = New System.Drawing.Size(213, 22)
@@ -447,7 +506,6 @@ Partial Class Main
         '
         'mu_kp
         '
-        Me.mu_kp.Enabled = False
         Me.mu_kp.Name = "mu_kpToolStripMenuItem"
         Me.mu_kp.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
                         Or System.Windows.Forms.Keys.B), System.Windows.Forms.Keys)
@@ -456,7 +514,6 @@ Partial Class Main
         '
         'mu_jp
         '
-        Me.mu_jp.Enabled = False
         Me.mu_jp.Name = "mu_jpToolStripMenuItem"
         Me.mu_jp.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
                         Or System.Windows.Forms.Keys.F), System.Windows.Forms.Keys)
@@ -534,7 +591,7 @@ Partial Class Main
         '
         'mu_Tools
         '
-        Me.mu_Tools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.openFileToolStripMenuItem, Me.saveFileToolStripMenuItem})
+        Me.mu_Tools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.openFileToolStripMenuItem, Me.saveFileToolStripMenuItem, Me.SearchToolStripMenuItem, Me.StatsToolStripMenuItem, Me.AboutToolStripMenuItem, Me.ReadMeToolStripMenuItem1})
         Me.mu_Tools.Name = "mu_ToolsToolStripMenuItem"
         Me.mu_Tools.Size = New System.Drawing.Size(44, 20)
         Me.mu_Tools.Text = "Tools"
@@ -656,7 +713,7 @@ Partial Class Main
         Me.lblPlayMode.Name = "lblPlayMode"
         Me.lblPlayMode.Size = New System.Drawing.Size(33, 13)
         Me.lblPlayMode.TabIndex = 21
-        Me.lblPlayMode.Text = "Speed"
+        Me.lblPlayMode.Text = "100%"
         '
         'tSeekBar
         '
@@ -707,7 +764,6 @@ Partial Class Main
         '
         'btnRewind
         '
-        Me.btnRewind.Enabled = False
         Me.btnRewind.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.btnRewind.Image = CType(resources.GetObject("btnRewind.Image"), System.Drawing.Image)
         Me.btnRewind.Location = New System.Drawing.Point(12, 156)
@@ -758,8 +814,7 @@ Partial Class Main
         Me.GroupBox2.Size = New System.Drawing.Size(237, 62)
         Me.GroupBox2.TabIndex = 24
         Me.GroupBox2.TabStop = False
-        Me.GroupBox2.Text = "Speed"
-        Me.GroupBox2.Visible = False
+        Me.GroupBox2.Text = "Volume"
         '
         'GroupBox1
         '
@@ -856,6 +911,51 @@ Partial Class Main
         Me.AxWindowsMediaPlayer1.TabIndex = 0
         Me.AxWindowsMediaPlayer1.Visible = False
         '
+        'VolUp
+        '
+        Me.VolUp.Name = "VolUp"
+        Me.VolUp.Text = "Volume Up"
+        '
+        'VolDown
+        '
+        Me.VolDown.Name = "VolDown"
+        Me.VolDown.Text = "Volume Down"
+        '
+        'MuteToolStripMenuItem3
+        '
+        Me.MuteToolStripMenuItem3.Name = "MuteToolStripMenuItem3"
+        Me.MuteToolStripMenuItem3.Text = "Mute"
+        '
+        'SearchToolStripMenuItem
+        '
+        Me.SearchToolStripMenuItem.Name = "SearchToolStripMenuItem"
+        Me.SearchToolStripMenuItem.Text = "Search..."
+        '
+        'StatsToolStripMenuItem
+        '
+        Me.StatsToolStripMenuItem.Name = "StatsToolStripMenuItem"
+        Me.StatsToolStripMenuItem.Text = "Statistics"
+        '
+        'AboutToolStripMenuItem
+        '
+        Me.AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
+        Me.AboutToolStripMenuItem.Text = "About"
+        '
+        'ReadMeToolStripMenuItem1
+        '
+        Me.ReadMeToolStripMenuItem1.Name = "ReadMeToolStripMenuItem1"
+        Me.ReadMeToolStripMenuItem1.Text = "ReadMe"
+        '
+        'OpenFileDialog1
+        '
+        Me.OpenFileDialog1.Multiselect = True
+        '
+        'MiniMode
+        '
+        Me.MiniMode.Name = "MiniMode"
+        Me.MiniMode.Text = "True"
+        Me.MiniMode.Visible = False
+        '
         'Main
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -880,6 +980,7 @@ Partial Class Main
         Me.Controls.Add(Me.MenuStrip1)
         Me.Controls.Add(Me.lbxRre)
         Me.Controls.Add(Me.AxWindowsMediaPlayer1)
+        Me.Controls.Add(Me.MiniMode)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MainMenuStrip = Me.MenuStrip1
@@ -907,6 +1008,142 @@ Partial Class Main
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents AxWindowsMediaPlayer1 As AxWMPLib.AxWindowsMediaPlayer
+    Friend WithEvents lbPlaylist As System.Windows.Forms.ListBox
+    Friend WithEvents timerPlayer As System.Windows.Forms.Timer
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents mu_File As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_Exi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_Tools As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_ma As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_window As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_fo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenPlaylistDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents rbTrack As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioWithoutStreamInfo As System.Windows.Forms.RadioButton
+    Friend WithEvents ItemsMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemoveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lbxRre As System.Windows.Forms.ListBox
+    Friend WithEvents lblSonginfo As System.Windows.Forms.Label
+    Friend WithEvents btnPrevious As System.Windows.Forms.Button
+    Friend WithEvents btnPause As System.Windows.Forms.Button
+    Friend WithEvents btnStop As System.Windows.Forms.Button
+    Friend WithEvents btnNext As System.Windows.Forms.Button
+    Friend WithEvents lblPlayMode As System.Windows.Forms.Label
+    Friend WithEvents tSeekBar As System.Windows.Forms.TrackBar
+    Friend WithEvents mu_Vie As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_ra As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents TimerCounter As System.Windows.Forms.Timer
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mu_next As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_md As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_pvd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbPlaylist As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents sSeekBar As System.Windows.Forms.TrackBar
+    Friend WithEvents timerSeekBar As System.Windows.Forms.Timer
+    Friend WithEvents btnPlay As System.Windows.Forms.Button
+    Friend WithEvents btnEject As System.Windows.Forms.Button
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mu_ra_2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblFreeSpace As System.Windows.Forms.Label
+    Friend WithEvents lblTimeCount As System.Windows.Forms.Label
+    Friend WithEvents mu_wa As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mu_speed As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_sh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnFar As System.Windows.Forms.Button
+    Friend WithEvents btnRewind As System.Windows.Forms.Button
+    Friend WithEvents mu_tr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_rep As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mu_pp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_Las As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_Pla As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mu_kb As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents balToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mu_use As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mu_kc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_kp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_jp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_sh_2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mu_speedUp As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents savePlaylistDialog As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents mu_speedDown As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_pb As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mu_ope_pl As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_au As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mu_vi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents openFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CPNotifyIcon As System.Windows.Forms.NotifyIcon
+    Friend WithEvents saveFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pls_fm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents pls_au As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pls_v As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pls_li As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents timerUsb As System.Windows.Forms.Timer
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents MiniMode As System.Windows.Forms.Label
+    Friend WithEvents VolUp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VolDown As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MuteToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SearchToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReadMeToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VViideosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViideosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CloseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CloseToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShuffleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RepeatToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReverseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FullscreenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitFullscreenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InformationExtractorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PreviousPlaylistToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SkipBackwardsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowDialogs5ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HideWindowToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChangeArtworkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenContainingLocationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MarkAsPlayedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GoToBeginToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditMetadataToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlayItemNextToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewInformationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MergeWithNextToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UndoChangesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyFilePathToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MoveUpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MoveDownToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PropertiesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ResetPlaybackTimesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListTagsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JumpToArtistToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RenameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShuffleFromHereToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
 End Class
 End Namespace

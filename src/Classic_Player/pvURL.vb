@@ -10,11 +10,11 @@ Public Class pvURL
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
-            Main.WindowsMediaPlayer.URL = (TextBox1.Text)
-            Main.WindowsMediaPlayer.Ctlcontrols.play()
-            Main.TidyNagianToolStripMenuItem.Enabled = True
-            Main.DanaToolStripMenuItem.Enabled = True
-            Main.DashToolStripMenuItem.Enabled = True
+            Main.AxWindowsMediaPlayer1.URL = (TextBox1.Text)
+            Main.AxWindowsMediaPlayer1.Ctlcontrols.play()
+            Main.balToolStripMenuItem.Enabled = True
+            Main.mu_use.Enabled = True
+            Main.mu_kb.Enabled = True
             Me.Close()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error")

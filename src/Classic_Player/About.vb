@@ -1,0 +1,4 @@
+Namespace Classic_Player
+Public Class About
+End Class
+End Namespace
