@@ -13,7 +13,7 @@ Partial Public Class Main
 
 #Region "Menu Initializer"
 
-    Private Sub Minimalistic_View_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Minimalistic_View_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_window.CheckedChanged
         ' A height of 482 shows the playlist panel and 268 hides it. The width is 266 in both.
         If mu_window.Checked Then
             Me.Size = New Size(266, 482)
@@ -24,7 +24,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub AlwaysOnTopToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AlwaysOnTopToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_ra.CheckedChanged
         If mu_ra.Checked Then
             Me.TopMost = True
         Else
@@ -35,7 +35,7 @@ Partial Public Class Main
 
 #Region "Timer"
 
-    Private Sub Timer7_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer7_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timerSeekBar.Tick
         Try
             If AxWindowsMediaPlayer1.currentMedia Is Nothing Then
                 timerSeekBar.Enabled = False
@@ -60,16 +60,16 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub ProgBar_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ProgBar_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles sSeekBar.MouseDown
         ' timerSeekBar is held off while the bar is pressed and re-enabled on release.
         timerSeekBar.Enabled = False
     End Sub
 
-    Private Sub ProgBar_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ProgBar_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sSeekBar.MouseEnter
         timerSeekBar.Enabled = True
     End Sub
 
-    Private Sub ProgBar_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ProgBar_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles sSeekBar.MouseUp
         ' The bar value is in seconds, the same unit as currentPosition, so it can seek directly.
         AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = sSeekBar.Value
         timerSeekBar.Enabled = True
@@ -78,7 +78,7 @@ Partial Public Class Main
 
 #Region "Media Control"
 
-    Private Sub btnprev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnprev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrevious.Click
         Try
             If lbPlaylist.SelectedIndex > 0 Then
                 lbPlaylist.SelectedIndex = lbPlaylist.SelectedIndex - 1
@@ -94,7 +94,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub btnnext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnnext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
         Try
             ' On the last item, index + 1 is past the end and the setter throws. The catch leaves
             ' the current track playing.
@@ -108,7 +108,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub ExitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_Exi.Click
         If mu_wa.Checked = True Then
             Dim result As MsgBoxResult = MsgBox("Are You Sure You Want To Exit?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Exit?")
             If result = vbYes Then
@@ -123,11 +123,11 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub ReadMeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReadMeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles openFileToolStripMenuItem.Click
         pvURL.Show()
     End Sub
 
-    Private Sub ListBox1_MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListBox1_MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbPlaylist.MouseDoubleClick
         songSelect = lbPlaylist.Items.Count
         If songSelect > 0 And lbPlaylist.SelectedIndex > -1 Then
             Dim Index% = lbPlaylist.SelectedIndex
@@ -142,7 +142,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         [About].ShowDialog()
     End Sub
 
@@ -150,14 +150,14 @@ Partial Public Class Main
 
 #Region "Player Buttons"
 
-    Private Sub BtnFF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnFF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFar.Click
         AxWindowsMediaPlayer1.Ctlcontrols.fastForward()
         ' Play and pause stay disabled while scanning. btnpause_Click enables them again.
         btnPause.Enabled = False
         btnPlay.Enabled = False
     End Sub
 
-    Private Sub btnRW_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRW_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRewind.Click
         AxWindowsMediaPlayer1.Ctlcontrols.fastReverse()
     End Sub
 
@@ -165,7 +165,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub AxWindowsMediaPlayer1_PlayStateChange(ByVal sender As System.Object, ByVal e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent)
+    Private Sub AxWindowsMediaPlayer1_PlayStateChange(ByVal sender As System.Object, ByVal e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent) Handles AxWindowsMediaPlayer1.PlayStateChange
         ' The cases follow the Windows Media Player playState numbering. Values past 12 show the
         ' raw number.
         Select Case e.newState
@@ -201,7 +201,7 @@ Partial Public Class Main
         End Select
     End Sub
 
-    Private Sub btnplay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnplay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPlay.Click
         btnPause.Enabled = True
         timerPlayer.Enabled = True
         btnStop.Enabled = True
@@ -224,7 +224,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub btnpause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnpause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPause.Click
         AxWindowsMediaPlayer1.Ctlcontrols.pause()
         btnNext.Enabled = True
         timerPlayer.Enabled = False
@@ -233,7 +233,7 @@ Partial Public Class Main
         btnFar.Enabled = True
     End Sub
 
-    Private Sub btnstop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnstop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
         AxWindowsMediaPlayer1.Ctlcontrols.stop()
         timerPlayer.Enabled = False
         btnPause.Enabled = False
@@ -244,7 +244,7 @@ Partial Public Class Main
 #End Region
 
 #Region "Next/Back Timers"
-    Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_jp.Click
         Try
             ' Same step as btnnext. Past the last item the setter throws and the catch ends the
             ' tick with nothing changed.
@@ -258,7 +258,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_kp.Click
         Try
             ' The > 0 guard keeps the first item from stepping to index -1.
             If lbPlaylist.SelectedIndex > 0 Then
@@ -273,7 +273,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub StatsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub StatsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatsToolStripMenuItem.Click
         Statistics.ShowDialog()
     End Sub
 
@@ -281,21 +281,21 @@ Partial Public Class Main
 
 #Region "FF/RW/Asynch Timers"
 
-    Private Sub btnFF_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFF_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFar.MouseDown
         AxWindowsMediaPlayer1.Ctlcontrols.fastForward()
         btnPause.Enabled = False
         btnPlay.Enabled = False
         btnFar.Enabled = False
     End Sub
 
-    Private Sub btnRW_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRW_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRewind.MouseDown
         AxWindowsMediaPlayer1.Ctlcontrols.fastReverse()
     End Sub
 
 #End Region
 
 #Region "Volume Controls"
-    Private Sub btnMute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnMute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MuteToolStripMenuItem3.Click
         ' Muted is the only toggle state. The volume controls stay disabled for as long as it is
         ' True.
         If Not Muted Then
@@ -320,7 +320,7 @@ Partial Public Class Main
         mciSendString("", 0, 0, 0)
     End Sub
 
-    Private Sub btnUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolUp.Click
         ' The volume is read back from the player instead of reusing the computed value, so the
         ' slider always shows what the player holds.
         AxWindowsMediaPlayer1.settings.volume = tSeekBar.Value + 10
@@ -328,7 +328,7 @@ Partial Public Class Main
         lblPlayMode.Text = tSeekBar.Value & "%"
     End Sub
 
-    Private Sub btndown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btndown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolDown.Click
         AxWindowsMediaPlayer1.settings.volume = tSeekBar.Value - 10
         tSeekBar.Value = AxWindowsMediaPlayer1.settings.volume
         lblPlayMode.Text = tSeekBar.Value & "%"
@@ -338,9 +338,11 @@ Partial Public Class Main
 
 #Region "Adding Music To the List"
     Private Sub AddMusicToListBox(ByVal fname As String)
+        lbPlaylist.Items.Add(Path.GetFileNameWithoutExtension(fname))
+        lbxRre.Items.Add(fname)
     End Sub
 
-    Private Sub AddFilesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddFilesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_fo.Click
         OpenFileDialog1.InitialDirectory = System.Environment.GetFolderPath(Environment.SpecialFolder.MyMusic)
         OpenFileDialog1.Filter = "MP3s,WAVs,WMAs and MIDIs|*.mp3;*.wav;*.wma;*.mid"
         If (OpenFileDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK) Then
@@ -375,7 +377,10 @@ Partial Public Class Main
         lb.BeginUpdate()
         Dim lbitems As System.Collections.ArrayList
         lbitems = New System.Collections.ArrayList(lb.Items)
+        ' The paths are dealt in the same order, so each name keeps its own file.
+        Dim paths As New System.Collections.ArrayList(lbxRre.Items)
         lb.Items.Clear()
+        lbxRre.Items.Clear()
         Dim nindex As Integer
         Do While lbitems.Count > 0
             ' Random.Next excludes its upper bound, so nindex is always a valid index. With 3
@@ -385,11 +390,13 @@ Partial Public Class Main
 
             lb.Items.Add(lbitems(nindex))
             lbitems.RemoveAt(nindex)
+            lbxRre.Items.Add(paths(nindex))
+            paths.RemoveAt(nindex)
         Loop
         lb.EndUpdate()
     End Sub
 
-    Private Sub ShuffleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShuffleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_sh.Click
         Try
             Call Shuffle(lbPlaylist)
         Catch ex As Exception
@@ -401,12 +408,12 @@ Partial Public Class Main
 
 #Region "Misc. Functions"
 
-    Private Sub btnaxe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnaxe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem9.Click
         MsgBox("There Are " & lbPlaylist.Items.Count, MsgBoxStyle.Information, "Library")
 
     End Sub
 
-    Private Sub RepeatToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RepeatToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_md.CheckedChanged
         ' mu_tr and mu_rep are kept opposite, so exactly one is checked.
         If mu_md.Checked Then
             Repeat = True
@@ -419,11 +426,11 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub SearchToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SearchToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SearchToolStripMenuItem.Click
         Search.ShowDialog()
     End Sub
 
-    Private Sub ListViewToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListViewToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_pvd.CheckedChanged
         ' Exactly one of the list and list views is visible at a time.
         If mu_pvd.Checked = True Then
             lbPlaylist.Visible = False
@@ -437,7 +444,7 @@ Partial Public Class Main
 #End Region
 
 #Region "Click to minimize, click to restore"
-    Private Sub IconClickToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub IconClickToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_ma.CheckedChanged
         If mu_ma.Checked = True Then
             ' Acts only if the form is already minimized when the option is checked.
             If WindowState = FormWindowState.Minimized Then
@@ -452,7 +459,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub NotifyIcon1_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub NotifyIcon1_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles CPNotifyIcon.MouseClick
         If WindowState = FormWindowState.Minimized Then
             ' The form is shown before WindowState is reset, because the minimized check above
             ' depends on that state.
@@ -462,19 +469,19 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub MiniModeToolStripMenuItem1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MiniModeToolStripMenuItem1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_ma.CheckedChanged
         My.Settings.mini = mu_ma.Checked
     End Sub
 
-    Private Sub Main_FormClosing(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Main_FormClosing(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.FormClosing
         My.Settings.Save()
     End Sub
 
-    Private Sub ConfirmOnExitToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ConfirmOnExitToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_wa.CheckedChanged
         My.Settings.confirm = mu_wa.Checked
     End Sub
 
-    Private Sub ReadMeToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReadMeToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadMeToolStripMenuItem1.Click
         Try
             Dim readmeDir As String
             ' Replace is case-sensitive. A startup path without that exact text is used unchanged.
@@ -487,7 +494,7 @@ Partial Public Class Main
 #End Region
 
 #Region "Notify Icon Stuff"
-    Private Sub NotifyIcon1_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NotifyIcon1_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CPNotifyIcon.MouseMove
         Try
             If AxWindowsMediaPlayer1.playState = 3 Then
                 ' NotifyIcon.Text is limited to 63 characters in .NET Framework, and longer text
@@ -503,7 +510,7 @@ Partial Public Class Main
 #End Region
 
 #Region "Mini Player Animator"
-    Private Sub ToolStripMenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_ma.Click
         ' MiniMode.Text holds the state as the string "True" or "False". Any other text makes this
         ' do nothing.
         If MiniMode.Text = "True" Then

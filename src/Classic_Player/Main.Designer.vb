@@ -373,9 +373,7 @@ Partial Class Main
         '
         'mu_ma
         '
-        Me.mu_ma.Checked = True
         Me.mu_ma.CheckOnClick = True
-        Me.mu_ma.CheckState = System.Windows.Forms.CheckState.Checked
         Me.mu_ma.Name = "mu_maToolStripMenuItem"
         Me.mu_ma.Size = New System.Drawing.Size(202, 22)
         Me.mu_ma.Text = "Main (Mini) Window"

@@ -12,7 +12,7 @@ Partial Public Class Main
     Private Files() As String
     Private SafeFile() As String
     Private Sub ListBox_DragDrop(ByVal sender As System.Object, _
-ByVal e As System.Windows.Forms.DragEventArgs)
+ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             ' Both arrays hold the same full paths from the drop; the display name is derived from
             ' the path below.
@@ -34,7 +34,7 @@ ByVal e As System.Windows.Forms.DragEventArgs)
     End Sub
 
     Private Sub del_s(ByVal sender As System.Object, _
-    ByVal e As System.Windows.Forms.MouseEventArgs)
+    ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbPlaylist.MouseDoubleClick
         Try
             mu_next.Enabled = True
             RemoveToolStripMenuItem.Enabled = True
@@ -64,7 +64,7 @@ ByVal e As System.Windows.Forms.DragEventArgs)
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub List2_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub List2_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lbPlaylist.KeyDown
         dlength = lbPlaylist.Items.Count
         If e.KeyCode = Keys.Delete And dlength > 0 And lbPlaylist.SelectedIndex > -1 Then
 
@@ -80,13 +80,13 @@ ByVal e As System.Windows.Forms.DragEventArgs)
         End If
     End Sub
     Private Sub ListBox_DragEnter(ByVal sender As System.Object, _
-    ByVal e As System.Windows.Forms.DragEventArgs)
+    ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragEnter
 
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.All
         End If
     End Sub
-    Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim delqitem As MsgBoxResult
         If mu_wa.Checked Then
             delqitem = MsgBox("Are you sure you want to close Classic Player?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Close?")
@@ -105,7 +105,7 @@ ByVal e As System.Windows.Forms.DragEventArgs)
             End
         End If
     End Sub
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         mu_ma.Checked = My.Settings.mini
         ' This setting decides whether closing asks for confirmation.
         mu_wa.Checked = My.Settings.confirm
@@ -116,7 +116,7 @@ ByVal e As System.Windows.Forms.DragEventArgs)
 
         SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
     End Sub
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timerPlayer.Tick
         dlength = lbPlaylist.Items.Count
         ' Auto-advance runs only when neither repeat nor loop is checked and the list has at least
         ' two entries.
@@ -182,7 +182,7 @@ ByVal e As System.Windows.Forms.DragEventArgs)
             End Try
         End If
     End Sub
-    Private Sub PlaySong_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PlaySong_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_kb.Click
         mu_next.Enabled = True
         RemoveToolStripMenuItem.Enabled = True
         dlength = lbPlaylist.Items.Count
@@ -200,12 +200,12 @@ ByVal e As System.Windows.Forms.DragEventArgs)
             End If
         End If
     End Sub
-    Private Sub stop_click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub stop_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_use.Click
         AxWindowsMediaPlayer1.Ctlcontrols.stop()
         btnPlay.Enabled = False
         RemoveToolStripMenuItem.Enabled = False
     End Sub
-    Private Sub del_click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub del_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveToolStripMenuItem.Click
         dlength = lbPlaylist.Items.Count
         If dlength > 0 And lbPlaylist.SelectedIndex > -1 Then
             Dim b As Integer = lbPlaylist.SelectedIndex
@@ -216,7 +216,7 @@ ByVal e As System.Windows.Forms.DragEventArgs)
 
         End If
     End Sub
-    Private Sub delall_click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub delall_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearToolStripMenuItem.Click
         dlength = lbPlaylist.Items.Count
         If dlength > 0 Then
             ' Both lists are cleared together so no orphaned path or name is left behind.
@@ -256,7 +256,7 @@ ByVal e As System.Windows.Forms.DragEventArgs)
             ToolStripStatusLabel2.Text = "No Songs Loaded"
         End If
     End Sub
-    Private Sub add_click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub add_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem7.Click
         ' The FileOk handler adds the chosen files before ShowDialog returns, so the duplicate
         ' pass below sees them.
         OpenPlaylistDialog.ShowDialog()
@@ -269,7 +269,8 @@ ByVal e As System.Windows.Forms.DragEventArgs)
                     For r = s + 1 To lbPlaylist.Items.Count - 1
                         If lbPlaylist.Items(r) = ckch Then
                             Dim chktitle As String = "Already Added - " & lbPlaylist.Items(r)
-                            lbPlaylist.Items.Remove(lbPlaylist.Items(r))
+                            lbPlaylist.Items.RemoveAt(r)
+                            lbxRre.Items.RemoveAt(r)
                             MsgBox("The file: " & chktitle & ", can only be added once!", MsgBoxStyle.Exclamation)
                         End If
                     Next
@@ -279,7 +280,7 @@ ByVal e As System.Windows.Forms.DragEventArgs)
         Catch doh As Exception
         End Try
     End Sub
-    Private Sub opensfd(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub opensfd(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenPlaylistDialog.FileOk
         Try
             ' SafeFileNames are names without folders and FileNames are full paths, both in the
             ' same order, so the two lists stay aligned.
@@ -291,7 +292,7 @@ ByVal e As System.Windows.Forms.DragEventArgs)
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub stp_click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub stp_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_pb.Click
         mu_next.Enabled = True
         RemoveToolStripMenuItem.Enabled = True
         dlength = lbPlaylist.Items.Count
@@ -309,14 +310,14 @@ ByVal e As System.Windows.Forms.DragEventArgs)
             End If
         End If
     End Sub
-    Private Sub pausebtn(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub pausebtn(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPause.Click
         AxWindowsMediaPlayer1.Ctlcontrols.pause()
     End Sub
     Private Sub stopbtn(ByVal sender As System.Object, ByVal e As System.EventArgs)
         AxWindowsMediaPlayer1.Ctlcontrols.stop()
         btnPlay.Enabled = False
     End Sub
-    Private Sub Forwardbutton(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Forwardbutton(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_next.Click
         Try
             ' Past the last entry this throws, and the Catch leaves the current track and
             ' selection unchanged.
@@ -327,7 +328,7 @@ ByVal e As System.Windows.Forms.DragEventArgs)
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub Backbutton(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Backbutton(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_kc.Click
         Try
             ' The guard keeps the index from going below the first entry.
             If lbPlaylist.SelectedIndex > 0 Then
@@ -339,7 +340,7 @@ ByVal e As System.Windows.Forms.DragEventArgs)
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub ListBox2_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ListBox2_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbPlaylist.MouseClick
         ' The clicked name's index selects the matching path in lbxRre, and that file is loaded
         ' at once.
         lbPlaylist.SelectedItem = lbPlaylist.SelectedItem
@@ -351,7 +352,7 @@ ByVal e As System.Windows.Forms.DragEventArgs)
     ''' The volume bar value is passed straight through as the player volume and shown as a
     ''' percentage.
     ''' </summary>
-    Private Sub volumechanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub volumechanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tSeekBar.ValueChanged
         AxWindowsMediaPlayer1.settings.volume() = tSeekBar.Value
         lblPlayMode.Text = tSeekBar.Value & "%"
     End Sub
@@ -374,7 +375,7 @@ ByVal e As System.Windows.Forms.DragEventArgs)
             End If
         End If
     End Sub
-    Private Sub pauseChange(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub pauseChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles balToolStripMenuItem.Click
         AxWindowsMediaPlayer1.Ctlcontrols.pause()
         btnPlay.Enabled = True
         RemoveToolStripMenuItem.Enabled = False
@@ -382,7 +383,7 @@ ByVal e As System.Windows.Forms.DragEventArgs)
         balToolStripMenuItem.Enabled = True
         mu_kb.Enabled = True
     End Sub
-    Private Sub stopChange(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub stopChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_use.Click
         AxWindowsMediaPlayer1.Ctlcontrols.stop()
         RemoveToolStripMenuItem.Enabled = False
         mu_use.Enabled = False
@@ -391,7 +392,7 @@ ByVal e As System.Windows.Forms.DragEventArgs)
         btnPlay.Enabled = False
 
     End Sub
-    Private Sub add_sic_clck(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub add_sic_clck(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem8.Click
         OpenPlaylistDialog.ShowDialog()
         Try
             For c = 0 To lbPlaylist.Items.Count - 1
@@ -400,7 +401,8 @@ ByVal e As System.Windows.Forms.DragEventArgs)
                     For m = c + 1 To lbPlaylist.Items.Count - 1
                         If lbPlaylist.Items(m) = ckch Then
                             Dim chkfile As String = "Already Added - " & lbPlaylist.Items(m)
-                            lbPlaylist.Items.Remove(lbPlaylist.Items(m))
+                            lbPlaylist.Items.RemoveAt(m)
+                            lbxRre.Items.RemoveAt(m)
                             MsgBox("The file: " & chkfile & ", can only be added once!", MsgBoxStyle.Exclamation)
                         End If
                     Next
@@ -410,7 +412,7 @@ ByVal e As System.Windows.Forms.DragEventArgs)
         Catch exx As Exception
         End Try
     End Sub
-    Private Sub CheckMedia(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckMedia(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerCounter.Tick
         ' The video menu items are enabled only while the current media has video.
         If AxWindowsMediaPlayer1.Ctlcontrols.isAvailable("video") Then
             VViideosToolStripMenuItem.Enabled = True
