@@ -148,3 +148,37 @@ Friend Module Harness
         Return String.Join(" ", files.Select(Function(s) """" & s & """"))
     End Function
 End Module
+
+''' <summary>
+''' Each test gets the program's main form, shown, and leaves it disposed.
+''' </summary>
+Public MustInherit Class FormTest
+    Implements IDisposable
+
+    Protected ReadOnly f As Main = OpenMain()
+
+    ''' <summary>
+    ''' Writes WAV files of the given length and drops them on the playlist.
+    ''' </summary>
+    Protected Function Add(ByVal seconds As Double, ByVal ParamArray names() As String) As String()
+        Dim files() As String = names.Select(Function(n) Wav(n, seconds)).ToArray()
+        Drop(f, files)
+        Return files
+    End Function
+
+    Protected ReadOnly Property Playing As String
+        Get
+            Return f.AxWindowsMediaPlayer1.currentMedia.name
+        End Get
+    End Property
+
+    Protected ReadOnly Property Status As String
+        Get
+            Return f.ToolStripStatusLabel2.Text
+        End Get
+    End Property
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseMain()
+    End Sub
+End Class
