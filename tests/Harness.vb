@@ -126,7 +126,8 @@ Friend Module Harness
                         CType(Field(dialog, "openSaveButton"), Button).PerformClick()
                     Else
                         seen.Add(open.Text)
-                        CType(reply, Action(Of Form))(open)
+                        ' Run after this tick, so that a message box that it opens is answered too.
+                        open.BeginInvoke(reply, open)
                     End If
                 Next
             End Sub
