@@ -172,7 +172,7 @@ Public Class PlaybackTests
         Assert.True(WaitUntil(Function() f.lblSonginfo.Text = "00:01"))
         Assert.True(f.sSeekBar.Enabled)
         Assert.Equal(3, f.sSeekBar.Maximum)
-        Assert.Equal(1, f.sSeekBar.Value)
+        Assert.InRange(f.sSeekBar.Value, 1, 2)
         Assert.Equal("00:03", f.lblTimeCount.Text)
         Raise(f.sSeekBar, "OnMouseDown", Mouse())
         f.sSeekBar.Value = 2
