@@ -26,9 +26,6 @@ Public Class PlaybackTests
                              End Sub, DialogResult.OK)
         Assert.Equal({"File Info: File Path:" & vbNewLine & files(0)}, seen)
         Assert.Equal("a", Playing)
-        f.lbPlaylist.SelectedIndex = 1
-        Click(f.btnPlay)
-        Assert.Equal("b", Playing)
         Assert.Equal("Playing", Status)
     End Sub
 

@@ -45,7 +45,6 @@ Public Class WindowTests
 
     <Fact>
     Public Sub MiniOptionWhileMinimizedHidesToTheTrayAndAClickOnTheIconRestores()
-        Add(5, "a")
         f.mu_ma.Checked = False
         f.WindowState = FormWindowState.Minimized
         Assert.True(WaitUntil(Function() f.WindowState = FormWindowState.Minimized))
