@@ -59,9 +59,10 @@ Public Class ToolsTests
     Public Sub SearchSelectsTheFirstMatchOrSaysNoneWasFound()
         Add(5, "alpha", "beta", "gamma")
         Dim hint As String = Nothing
+        Dim search As Search = Nothing
         Dim seen = Answering(Sub() Click(f.SearchToolStripMenuItem),
                              New Action(Of Form)(Sub(d)
-                                                     Dim search As Search = d
+                                                     search = d
                                                      hint = search.txtSearch.Text
                                                      search.txtSearch.Text = "zzz"
                                                      search.btnFind.PerformClick()
@@ -71,6 +72,15 @@ Public Class ToolsTests
         Assert.Equal("Search the playlist...", hint)
         Assert.Equal("Search: No playlist entry contains ""zzz"".", seen(1))
         Assert.Equal(2, f.lbPlaylist.SelectedIndex)
+        ' Closed, the dialog is disposed (so that it leaves no message box owned by it behind), and
+        ' opens again as a new one.
+        Assert.True(search.IsDisposed)
+        Answering(Sub() Click(f.SearchToolStripMenuItem),
+                  New Action(Of Form)(Sub(d)
+                                          hint = CType(d, Search).txtSearch.Text
+                                          d.Close()
+                                      End Sub))
+        Assert.Equal("Search the playlist...", hint)
     End Sub
 
     <Fact>

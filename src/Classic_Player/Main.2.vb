@@ -428,6 +428,7 @@ Partial Public Class Main
 
     Private Sub SearchToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SearchToolStripMenuItem.Click
         Search.ShowDialog()
+        Search.Dispose()
     End Sub
 
     Private Sub ListViewToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_pvd.CheckedChanged
