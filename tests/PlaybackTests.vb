@@ -27,6 +27,11 @@ Public Class PlaybackTests
         Assert.Equal({"File Info: File Path:" & vbNewLine & files(0)}, seen)
         Assert.Equal("a", Playing)
         Assert.Equal("Playing", Status)
+        ' Stop from the menu holds: the next entry does not start.
+        Click(f.mu_use)
+        Pump(500)
+        Assert.Equal("Stopped", Status)
+        Assert.Equal("a", Playing)
     End Sub
 
     <Fact>
@@ -55,7 +60,7 @@ Public Class PlaybackTests
 
     <Fact>
     Public Sub PauseAndStopByButtonAndMenu()
-        Add(5, "a")
+        Add(1, "a", "b")
         f.lbPlaylist.SelectedIndex = 0
         Click(f.btnPlay)
         Click(f.btnPause)
@@ -75,6 +80,9 @@ Public Class PlaybackTests
         Click(f.mu_use)
         Assert.Equal("Stopped", Status)
         Assert.False(f.btnPlay.Enabled)
+        ' Playing again from the list goes on to the next track at the end.
+        Raise(f.lbPlaylist, "OnMouseClick", Mouse())
+        Assert.True(WaitUntil(Function() Playing = "b"))
     End Sub
 
     <Fact>

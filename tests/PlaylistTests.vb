@@ -18,6 +18,11 @@ Public Class PlaylistTests
         Assert.EndsWith("The file: Already Added - a.wav, can only be added once!", seen(1))
         Assert.Equal({"a.wav", "b.wav"}, Playlist(f))
         Assert.Equal({a, b}, Paths(f))
+        ' Two more of one name: both go, and each name keeps its own file.
+        seen = Answering(Sub() Click(f.ToolStripMenuItem7), Quoted(b, b), DialogResult.OK, DialogResult.OK)
+        Assert.Equal(3, seen.Count)
+        Assert.Equal({"a.wav", "b.wav"}, Playlist(f))
+        Assert.Equal({a, b}, Paths(f))
     End Sub
 
     <Fact>

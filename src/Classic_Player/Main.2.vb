@@ -15,7 +15,7 @@ Partial Public Class Main
 
     Private Sub Minimalistic_View_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_window.CheckedChanged
         ' A height of 482 shows the playlist panel and 268 hides it. The width is 266 in both.
-        If mu_window.Checked Then
+        If Not mu_window.Checked Then
             Me.Size = New Size(266, 482)
             GroupBox1.Visible = True
         Else
@@ -177,6 +177,8 @@ Partial Public Class Main
                 ToolStripStatusLabel2.Text = "Paused"
             Case 3
                 ToolStripStatusLabel2.Text = "Playing"
+                ' A stop from the menu holds auto-advance off until something plays again.
+                timerPlayer.Enabled = True
             Case 4
                 ToolStripStatusLabel2.Text = "ScanForward"
             Case 5
@@ -485,8 +487,9 @@ Partial Public Class Main
     Private Sub ReadMeToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadMeToolStripMenuItem1.Click
         Try
             Dim readmeDir As String
-            ' Replace is case-sensitive. A startup path without that exact text is used unchanged.
-            readmeDir = Application.StartupPath.Replace("bin\debug", "")
+            ' Replace ignores case, so "bin\Debug" is taken out too. A startup path without that
+            ' text is used unchanged.
+            readmeDir = Replace(Application.StartupPath, "bin\debug", "", Compare:=CompareMethod.Text)
             Process.Start(readmeDir + "README.html")
         Catch ex As Exception
             MsgBox("Error Loading ReadMe! If you see this message all day, reboot your computer!", MsgBoxStyle.Exclamation, "Can't Find File!")

@@ -36,7 +36,7 @@ Partial Public Class Main
             MoveUpToolStripMenuItem.Enabled = False
             MoveDownToolStripMenuItem.Enabled = False
             PropertiesToolStripMenuItem.Enabled = False
-            ResetPlaybackTimesToolStripMenuItem.Enabled = True
+            ResetPlaybackTimesToolStripMenuItem.Enabled = False
             ListTagsToolStripMenuItem.Enabled = False
             JumpToArtistToolStripMenuItem.Enabled = False
             RenameToolStripMenuItem.Enabled = False

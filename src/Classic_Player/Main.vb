@@ -20,9 +20,8 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
             SafeFile = e.Data.GetData(DataFormats.FileDrop)
             For i As Integer = 0 To Files.Length - 1
                 fi = New FileInfo(SafeFile(i))
-                ' Drops the last four characters to hide a dot plus a three-letter extension, e.g.
-                ' "song.mp3" becomes "song".
-                Dim checkh As String = fi.Name.Remove(fi.Name.Length - 4, 4)
+                ' Drops the extension, whatever its length, e.g. "song.mp3" becomes "song".
+                Dim checkh As String = Path.GetFileNameWithoutExtension(fi.Name)
                 lbPlaylist.Items.Add(checkh)
             Next
             ' Paths are added after the names and in the same order, so index i names the same
@@ -262,11 +261,11 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
         OpenPlaylistDialog.ShowDialog()
         Try
             ' Compares display names pairwise and keeps the first occurrence, removing each later
-            ' match.
+            ' match from the end back, so a removal shifts no entry that is still to be compared.
             For s = 0 To lbPlaylist.Items.Count - 1
                 Dim ckch As String = lbPlaylist.Items(s)
                 Try
-                    For r = s + 1 To lbPlaylist.Items.Count - 1
+                    For r = lbPlaylist.Items.Count - 1 To s + 1 Step -1
                         If lbPlaylist.Items(r) = ckch Then
                             Dim chktitle As String = "Already Added - " & lbPlaylist.Items(r)
                             lbPlaylist.Items.RemoveAt(r)
@@ -385,6 +384,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
     End Sub
     Private Sub stopChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_use.Click
         AxWindowsMediaPlayer1.Ctlcontrols.stop()
+        timerPlayer.Enabled = False
         RemoveToolStripMenuItem.Enabled = False
         mu_use.Enabled = False
         balToolStripMenuItem.Enabled = False
@@ -398,7 +398,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
             For c = 0 To lbPlaylist.Items.Count - 1
                 Dim ckch As String = lbPlaylist.Items(c)
                 Try
-                    For m = c + 1 To lbPlaylist.Items.Count - 1
+                    For m = lbPlaylist.Items.Count - 1 To c + 1 Step -1
                         If lbPlaylist.Items(m) = ckch Then
                             Dim chkfile As String = "Already Added - " & lbPlaylist.Items(m)
                             lbPlaylist.Items.RemoveAt(m)
