@@ -15,7 +15,7 @@ Friend Module Harness
     ''' </summary>
     Function OpenMain() As Main
         Dim f As Main = Global.My.MyProject.Forms.Main
-        f.mu_wa.Checked = False
+        f.mu_confirm.Checked = False
         f.Show()
         Pump(50)
         Return f
@@ -76,7 +76,7 @@ Friend Module Harness
     End Function
 
     Function Paths(ByVal f As Main) As String()
-        Return f.lbxRre.Items.Cast(Of Object).Select(Function(o) o.ToString()).ToArray()
+        Return f.lbPaths.Items.Cast(Of Object).Select(Function(o) o.ToString()).ToArray()
     End Function
 
     Sub Raise(ByVal target As Object, ByVal method As String, ByVal e As EventArgs)

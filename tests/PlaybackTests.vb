@@ -28,7 +28,7 @@ Public Class PlaybackTests
         Assert.Equal("a", Playing)
         Assert.Equal("Playing", Status)
         ' Stop from the menu holds: the next entry does not start.
-        Click(f.mu_use)
+        Click(f.mu_stop)
         Pump(500)
         Assert.Equal("Stopped", Status)
         Assert.Equal("a", Playing)
@@ -72,12 +72,12 @@ Public Class PlaybackTests
         ' Playback Button resumes the paused track and so offers Pause in the menu.
         Click(f.mu_pb)
         Assert.Equal("Playing", Status)
-        Click(f.balToolStripMenuItem)
+        Click(f.mu_pause)
         Assert.Equal("Paused", Status)
-        Click(f.mu_kb)
+        Click(f.mu_play)
         Assert.Equal("Playing", Status)
         Answering(Sub() Raise(f.lbPlaylist, "OnMouseDoubleClick", Mouse()), DialogResult.OK)
-        Click(f.mu_use)
+        Click(f.mu_stop)
         Assert.Equal("Stopped", Status)
         Assert.False(f.btnPlay.Enabled)
         ' Playing again from the list goes on to the next track at the end.
@@ -94,14 +94,14 @@ Public Class PlaybackTests
         Assert.Equal("b", Playing)
         Click(f.btnPrevious)
         Assert.Equal("a", Playing)
-        Click(f.mu_jp)
+        Click(f.mu_skipForward)
         Assert.Equal("b", Playing)
-        Click(f.mu_kp)
+        Click(f.mu_skipBack)
         Assert.Equal("a", Playing)
         Click(f.mu_pb)
         Click(f.mu_next)
         Assert.Equal("b", Playing)
-        Click(f.mu_kc)
+        Click(f.mu_prev)
         Assert.Equal("a", Playing)
         Assert.Equal(0, f.lbPlaylist.SelectedIndex)
     End Sub
@@ -123,7 +123,7 @@ Public Class PlaybackTests
         f.lbPlaylist.SelectedIndex = 0
         Click(f.btnPlay)
         Click(f.btnPause)
-        Click(f.btnFar)
+        Click(f.btnForward)
         Assert.Equal("ScanForward", Status)
         Assert.False(f.btnPlay.Enabled)
         Assert.False(f.btnPause.Enabled)
@@ -187,23 +187,23 @@ Public Class PlaybackTests
 
     <Fact>
     Public Sub VolumeBarButtonsAndMute()
-        f.tSeekBar.Value = 40
+        f.volumeBar.Value = 40
         Assert.Equal(40, f.AxWindowsMediaPlayer1.settings.volume)
-        Assert.Equal("40%", f.lblPlayMode.Text)
+        Assert.Equal("40%", f.lblVolume.Text)
         For i As Integer = 1 To 7
             Click(f.VolUp)
         Next
-        Assert.Equal(100, f.tSeekBar.Value)
-        Assert.Equal("100%", f.lblPlayMode.Text)
-        f.tSeekBar.Value = 5
+        Assert.Equal(100, f.volumeBar.Value)
+        Assert.Equal("100%", f.lblVolume.Text)
+        f.volumeBar.Value = 5
         Click(f.VolDown)
         Assert.Equal(0, f.AxWindowsMediaPlayer1.settings.volume)
-        Assert.Equal("0%", f.lblPlayMode.Text)
-        Click(f.MuteToolStripMenuItem3)
+        Assert.Equal("0%", f.lblVolume.Text)
+        Click(f.MuteToolStripMenuItem)
         Assert.True(f.AxWindowsMediaPlayer1.settings.mute)
-        Assert.False(f.VolUp.Enabled Or f.VolDown.Enabled Or f.tSeekBar.Enabled)
-        Click(f.MuteToolStripMenuItem3)
+        Assert.False(f.VolUp.Enabled Or f.VolDown.Enabled Or f.volumeBar.Enabled)
+        Click(f.MuteToolStripMenuItem)
         Assert.False(f.AxWindowsMediaPlayer1.settings.mute)
-        Assert.True(f.VolUp.Enabled And f.VolDown.Enabled And f.tSeekBar.Enabled)
+        Assert.True(f.VolUp.Enabled And f.VolDown.Enabled And f.volumeBar.Enabled)
     End Sub
 End Class

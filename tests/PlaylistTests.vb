@@ -13,13 +13,13 @@ Public Class PlaylistTests
     <Fact>
     Public Sub ListMenuAddsAudioAndVideoFilesButEachNameOnlyOnce()
         Dim a As String = Wav("a"), b As String = Wav("b")
-        Answering(Sub() Click(f.ToolStripMenuItem7), Quoted(a, b))
-        Dim seen = Answering(Sub() Click(f.ToolStripMenuItem8), Quoted(a), DialogResult.OK)
+        Answering(Sub() Click(f.AudioFileToolStripMenuItem), Quoted(a, b))
+        Dim seen = Answering(Sub() Click(f.VideoFileToolStripMenuItem), Quoted(a), DialogResult.OK)
         Assert.EndsWith("The file: Already Added - a.wav, can only be added once!", seen(1))
         Assert.Equal({"a.wav", "b.wav"}, Playlist(f))
         Assert.Equal({a, b}, Paths(f))
         ' Two more of one name: both go, and each name keeps its own file.
-        seen = Answering(Sub() Click(f.ToolStripMenuItem7), Quoted(b, b), DialogResult.OK, DialogResult.OK)
+        seen = Answering(Sub() Click(f.AudioFileToolStripMenuItem), Quoted(b, b), DialogResult.OK, DialogResult.OK)
         Assert.Equal(3, seen.Count)
         Assert.Equal({"a.wav", "b.wav"}, Playlist(f))
         Assert.Equal({a, b}, Paths(f))
@@ -61,7 +61,7 @@ Public Class PlaylistTests
         Assert.Empty(Playlist(f))
         Assert.Empty(Paths(f))
         Assert.Equal(WMPLib.WMPPlayState.wmppsStopped, f.AxWindowsMediaPlayer1.playState)
-        Assert.False(f.mu_use.Enabled Or f.mu_next.Enabled Or f.mu_kb.Enabled Or f.sSeekBar.Enabled)
+        Assert.False(f.mu_stop.Enabled Or f.mu_next.Enabled Or f.mu_play.Enabled Or f.sSeekBar.Enabled)
         Assert.Equal("No Songs Loaded", Status)
         Assert.Equal("Choose File To Play", f.lblSonginfo.Text)
     End Sub
@@ -80,10 +80,10 @@ Public Class PlaylistTests
     <Fact>
     Public Sub ListMenuEntriesFollowTheListAndTheSelection()
         Raise(f.ItemsMenu, "OnOpening", New ComponentModel.CancelEventArgs())
-        Assert.False(f.ToolStripMenuItem9.Enabled Or f.ClearToolStripMenuItem.Enabled Or f.RemoveToolStripMenuItem.Enabled)
+        Assert.False(f.PlaylistToolStripMenuItem.Enabled Or f.ClearToolStripMenuItem.Enabled Or f.RemoveToolStripMenuItem.Enabled)
         Add(5, "a", "b")
         Raise(f.ItemsMenu, "OnOpening", New ComponentModel.CancelEventArgs())
-        Assert.True(f.ToolStripMenuItem9.Enabled And f.ClearToolStripMenuItem.Enabled)
+        Assert.True(f.PlaylistToolStripMenuItem.Enabled And f.ClearToolStripMenuItem.Enabled)
         Assert.False(f.RemoveToolStripMenuItem.Enabled)
         f.lbPlaylist.SelectedIndex = 1
         Raise(f.ItemsMenu, "OnOpening", New ComponentModel.CancelEventArgs())
@@ -94,6 +94,6 @@ Public Class PlaylistTests
     Public Sub PlaylistEntryShowsTheCount()
         Add(5, "a", "b")
         Raise(f.ItemsMenu, "OnOpening", New ComponentModel.CancelEventArgs())
-        Assert.Equal({"Library: There Are 2"}, Answering(Sub() Click(f.ToolStripMenuItem9), DialogResult.OK))
+        Assert.Equal({"Library: There Are 2"}, Answering(Sub() Click(f.PlaylistToolStripMenuItem), DialogResult.OK))
     End Sub
 End Class

@@ -7,15 +7,15 @@ Module Program
         Dim f As Main = OpenMain()
         Select Case args(0)
             Case "exit"
-                f.mu_wa.Checked = False
-                f.mu_ma.Checked = False
+                f.mu_confirm.Checked = False
+                f.mu_mini.Checked = False
                 f.mu_Exi.PerformClick()
                 Console.WriteLine("still running")
                 Return 3
             Case "state"
-                Console.WriteLine("confirm=" & f.mu_wa.Checked & " mini=" & f.mu_ma.Checked)
+                Console.WriteLine("confirm=" & f.mu_confirm.Checked & " mini=" & f.mu_mini.Checked)
             Case "close"
-                f.mu_wa.Checked = True
+                f.mu_confirm.Checked = True
                 Console.WriteLine(String.Join("|", Answering(AddressOf f.Close, DialogResult.No)))
                 Console.WriteLine(String.Join("|", Answering(AddressOf f.mu_Exi.PerformClick, DialogResult.Yes, DialogResult.No)))
                 Console.WriteLine("open=" & f.Visible)

@@ -22,10 +22,10 @@ Public Class ToolsTests
         End Try
         Assert.Equal("Playing", Status)
         Assert.Equal(a, f.AxWindowsMediaPlayer1.currentMedia.sourceURL)
-        Assert.True(f.balToolStripMenuItem.Enabled And f.mu_use.Enabled)
+        Assert.True(f.mu_pause.Enabled And f.mu_stop.Enabled)
         ' Playback > Play, now offered, plays the selection.
         f.lbPlaylist.SelectedIndex = 0
-        Click(f.mu_kb)
+        Click(f.mu_play)
         Assert.Equal("b", Playing)
     End Sub
 
@@ -85,7 +85,7 @@ Public Class ToolsTests
 
     <Fact>
     Public Sub ReadMeSaysWhenItCannotLoadTheFile()
-        Dim seen = Answering(Sub() Click(f.ReadMeToolStripMenuItem1), DialogResult.OK)
+        Dim seen = Answering(Sub() Click(f.ReadMeToolStripMenuItem), DialogResult.OK)
         Assert.Equal({"Can't Find File!: Error Loading ReadMe! If you see this message all day, reboot your computer!"}, seen)
     End Sub
 End Class

@@ -19,7 +19,7 @@ Public Class WindowTests
 
     <Fact>
     Public Sub AlwaysOnTopAndLoopMode()
-        Click(f.mu_ra)
+        Click(f.mu_onTop)
         Assert.True(f.TopMost)
         Click(f.mu_md)
         Assert.True(f.mu_tr.Checked)
@@ -27,28 +27,28 @@ Public Class WindowTests
         Click(f.mu_md)
         Assert.False(f.mu_tr.Checked)
         Assert.True(f.mu_rep.Checked)
-        Click(f.mu_ra)
+        Click(f.mu_onTop)
         Assert.False(f.TopMost)
     End Sub
 
     <Fact>
     Public Sub MiniWindowSlidesIntoTheCornerAndBackAndKeepsTheSetting()
         Dim area As Drawing.Rectangle = Screen.PrimaryScreen.WorkingArea
-        Dim mini As Boolean = f.mu_ma.Checked
-        Click(f.mu_ma)
+        Dim mini As Boolean = f.mu_mini.Checked
+        Click(f.mu_mini)
         Assert.Equal(New Drawing.Point(area.Width - f.Width, area.Height - f.Height), f.Location)
         Assert.Equal(Not mini, Global.My.MySettings.Default.mini)
-        Click(f.mu_ma)
+        Click(f.mu_mini)
         Assert.Equal(New Drawing.Point(500, 250), f.Location)
         Assert.Equal(mini, Global.My.MySettings.Default.mini)
     End Sub
 
     <Fact>
     Public Sub MiniOptionWhileMinimizedHidesToTheTrayAndAClickOnTheIconRestores()
-        f.mu_ma.Checked = False
+        f.mu_mini.Checked = False
         f.WindowState = FormWindowState.Minimized
         Assert.True(WaitUntil(Function() f.WindowState = FormWindowState.Minimized))
-        f.mu_ma.Checked = True
+        f.mu_mini.Checked = True
         Assert.False(f.Visible)
         Assert.True(f.CPNotifyIcon.Visible)
         Assert.Equal("I am a Classic Music Player", f.CPNotifyIcon.BalloonTipTitle)

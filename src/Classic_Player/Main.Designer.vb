@@ -27,9 +27,9 @@ Partial Class Main
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Main))
         Me.lbPlaylist = New System.Windows.Forms.ListBox
         Me.ItemsMenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.ToolStripMenuItem7 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem8 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem9 = New System.Windows.Forms.ToolStripMenuItem
+        Me.AudioFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.VideoFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PlaylistToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator
         Me.ClearToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.RemoveToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -53,10 +53,10 @@ Partial Class Main
         Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator
         Me.mu_Exi = New System.Windows.Forms.ToolStripMenuItem
         Me.mu_Vie = New System.Windows.Forms.ToolStripMenuItem
-        Me.mu_ra = New System.Windows.Forms.ToolStripMenuItem
-        Me.mu_ma = New System.Windows.Forms.ToolStripMenuItem
+        Me.mu_onTop = New System.Windows.Forms.ToolStripMenuItem
+        Me.mu_mini = New System.Windows.Forms.ToolStripMenuItem
         Me.mu_window = New System.Windows.Forms.ToolStripMenuItem
-        Me.mu_wa = New System.Windows.Forms.ToolStripMenuItem
+        Me.mu_confirm = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator11 = New System.Windows.Forms.ToolStripSeparator
         Me.mu_md = New System.Windows.Forms.ToolStripMenuItem
         Me.mu_tr = New System.Windows.Forms.ToolStripMenuItem
@@ -66,15 +66,15 @@ Partial Class Main
         Me.ToolStripSeparator18 = New System.Windows.Forms.ToolStripSeparator
         Me.mu_pvd = New System.Windows.Forms.ToolStripMenuItem
         Me.mu_Pla = New System.Windows.Forms.ToolStripMenuItem
-        Me.mu_kb = New System.Windows.Forms.ToolStripMenuItem
-        Me.balToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.mu_use = New System.Windows.Forms.ToolStripMenuItem
+        Me.mu_play = New System.Windows.Forms.ToolStripMenuItem
+        Me.mu_pause = New System.Windows.Forms.ToolStripMenuItem
+        Me.mu_stop = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator13 = New System.Windows.Forms.ToolStripSeparator
         Me.mu_next = New System.Windows.Forms.ToolStripMenuItem
-        Me.mu_kc = New System.Windows.Forms.ToolStripMenuItem
+        Me.mu_prev = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator14 = New System.Windows.Forms.ToolStripSeparator
-        Me.mu_kp = New System.Windows.Forms.ToolStripMenuItem
-        Me.mu_jp = New System.Windows.Forms.ToolStripMenuItem
+        Me.mu_skipBack = New System.Windows.Forms.ToolStripMenuItem
+        Me.mu_skipForward = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator15 = New System.Windows.Forms.ToolStripSeparator
         Me.mu_sh_2 = New System.Windows.Forms.ToolStripMenuItem
         Me.mu_ra_2 = New System.Windows.Forms.ToolStripMenuItem
@@ -91,18 +91,18 @@ Partial Class Main
         Me.OpenPlaylistDialog = New System.Windows.Forms.OpenFileDialog
         Me.rbTrack = New System.Windows.Forms.RadioButton
         Me.rbPlaylist = New System.Windows.Forms.RadioButton
-        Me.lbxRre = New System.Windows.Forms.ListBox
+        Me.lbPaths = New System.Windows.Forms.ListBox
         Me.lblFreeSpace = New System.Windows.Forms.Label
         Me.btnEject = New System.Windows.Forms.Button
         Me.btnNext = New System.Windows.Forms.Button
         Me.btnPlay = New System.Windows.Forms.Button
         Me.btnPrevious = New System.Windows.Forms.Button
-        Me.lblPlayMode = New System.Windows.Forms.Label
-        Me.tSeekBar = New System.Windows.Forms.TrackBar
+        Me.lblVolume = New System.Windows.Forms.Label
+        Me.volumeBar = New System.Windows.Forms.TrackBar
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.btnPause = New System.Windows.Forms.Button
         Me.btnStop = New System.Windows.Forms.Button
-        Me.btnFar = New System.Windows.Forms.Button
+        Me.btnForward = New System.Windows.Forms.Button
         Me.btnRewind = New System.Windows.Forms.Button
         Me.timerUsb = New System.Windows.Forms.Timer(Me.components)
         Me.GroupBox3 = New System.Windows.Forms.GroupBox
@@ -125,11 +125,11 @@ Partial Class Main
         Me.MiniMode = New System.Windows.Forms.Label
         Me.VolUp = New System.Windows.Forms.ToolStripMenuItem
         Me.VolDown = New System.Windows.Forms.ToolStripMenuItem
-        Me.MuteToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem
+        Me.MuteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SearchToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.StatsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ReadMeToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ReadMeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.VViideosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ViideosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CloseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -166,7 +166,7 @@ Partial Class Main
         Me.ShuffleFromHereToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ItemsMenu.SuspendLayout()
         Me.MenuStrip1.SuspendLayout()
-        CType(Me.tSeekBar, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.volumeBar, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox3.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
@@ -192,28 +192,28 @@ Partial Class Main
         '
         'ItemsMenu
         '
-        Me.ItemsMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem7, Me.ToolStripMenuItem8, Me.ToolStripMenuItem9, Me.ToolStripSeparator2, Me.ClearToolStripMenuItem, Me.RemoveToolStripMenuItem})
+        Me.ItemsMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AudioFileToolStripMenuItem, Me.VideoFileToolStripMenuItem, Me.PlaylistToolStripMenuItem, Me.ToolStripSeparator2, Me.ClearToolStripMenuItem, Me.RemoveToolStripMenuItem})
         Me.ItemsMenu.Name = "fileMenu"
         Me.ItemsMenu.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
         Me.ItemsMenu.Size = New System.Drawing.Size(145, 120)
         '
-        'ToolStripMenuItem7
+        'AudioFileToolStripMenuItem
         '
-        Me.ToolStripMenuItem7.Name = "mu_fiToolStripMenuItem1"
-        Me.ToolStripMenuItem7.Size = New System.Drawing.Size(144, 22)
-        Me.ToolStripMenuItem7.Text = "Audio File"
+        Me.AudioFileToolStripMenuItem.Name = "mu_fiToolStripMenuItem1"
+        Me.AudioFileToolStripMenuItem.Size = New System.Drawing.Size(144, 22)
+        Me.AudioFileToolStripMenuItem.Text = "Audio File"
         '
-        'ToolStripMenuItem8
+        'VideoFileToolStripMenuItem
         '
-        Me.ToolStripMenuItem8.Name = "mu_viToolStripMenuItem1"
-        Me.ToolStripMenuItem8.Size = New System.Drawing.Size(144, 22)
-        Me.ToolStripMenuItem8.Text = "Video File"
+        Me.VideoFileToolStripMenuItem.Name = "mu_viToolStripMenuItem1"
+        Me.VideoFileToolStripMenuItem.Size = New System.Drawing.Size(144, 22)
+        Me.VideoFileToolStripMenuItem.Text = "Video File"
         '
-        'ToolStripMenuItem9
+        'PlaylistToolStripMenuItem
         '
-        Me.ToolStripMenuItem9.Name = "mu_plToolStripMenuItem1"
-        Me.ToolStripMenuItem9.Size = New System.Drawing.Size(144, 22)
-        Me.ToolStripMenuItem9.Text = "Playlist"
+        Me.PlaylistToolStripMenuItem.Name = "mu_plToolStripMenuItem1"
+        Me.PlaylistToolStripMenuItem.Size = New System.Drawing.Size(144, 22)
+        Me.PlaylistToolStripMenuItem.Text = "Playlist"
         '
         'ToolStripSeparator2
         '
@@ -357,26 +357,26 @@ Partial Class Main
         '
         'mu_Vie
         '
-        Me.mu_Vie.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mu_ra, Me.mu_ma, Me.mu_window, Me.mu_wa, Me.ToolStripSeparator11, Me.mu_md, Me.mu_tr, Me.ToolStripSeparator17, Me.mu_rep, Me.mu_sh, Me.ToolStripSeparator18, Me.mu_pvd})
+        Me.mu_Vie.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mu_onTop, Me.mu_mini, Me.mu_window, Me.mu_confirm, Me.ToolStripSeparator11, Me.mu_md, Me.mu_tr, Me.ToolStripSeparator17, Me.mu_rep, Me.mu_sh, Me.ToolStripSeparator18, Me.mu_pvd})
         Me.mu_Vie.Name = "mu_VieToolStripMenuItem"
         Me.mu_Vie.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.T), System.Windows.Forms.Keys)
         Me.mu_Vie.Size = New System.Drawing.Size(44, 20)
         Me.mu_Vie.Text = "View"
         '
-        'mu_ra
+        'mu_onTop
         '
-        Me.mu_ra.CheckOnClick = True
-        Me.mu_ra.Name = "mu_raToolStripMenuItem"
-        Me.mu_ra.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.T), System.Windows.Forms.Keys)
-        Me.mu_ra.Size = New System.Drawing.Size(202, 22)
-        Me.mu_ra.Text = "Always on top"
+        Me.mu_onTop.CheckOnClick = True
+        Me.mu_onTop.Name = "mu_raToolStripMenuItem"
+        Me.mu_onTop.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.T), System.Windows.Forms.Keys)
+        Me.mu_onTop.Size = New System.Drawing.Size(202, 22)
+        Me.mu_onTop.Text = "Always on top"
         '
-        'mu_ma
+        'mu_mini
         '
-        Me.mu_ma.CheckOnClick = True
-        Me.mu_ma.Name = "mu_maToolStripMenuItem"
-        Me.mu_ma.Size = New System.Drawing.Size(202, 22)
-        Me.mu_ma.Text = "Main (Mini) Window"
+        Me.mu_mini.CheckOnClick = True
+        Me.mu_mini.Name = "mu_maToolStripMenuItem"
+        Me.mu_mini.Size = New System.Drawing.Size(202, 22)
+        Me.mu_mini.Text = "Main (Mini) Window"
         '
         'mu_window
         '
@@ -387,12 +387,12 @@ Partial Class Main
         Me.mu_window.Size = New System.Drawing.Size(202, 22)
         Me.mu_window.Text = "Playlist Window"
         '
-        'mu_wa
+        'mu_confirm
         '
-        Me.mu_wa.CheckOnClick = True
-        Me.mu_wa.Name = "mu_waToolStripMenuItem"
-        Me.mu_wa.Size = New System.Drawing.Size(202, 22)
-        Me.mu_wa.Text = "Dialogue window"
+        Me.mu_confirm.CheckOnClick = True
+        Me.mu_confirm.Name = "mu_waToolStripMenuItem"
+        Me.mu_confirm.Size = New System.Drawing.Size(202, 22)
+        Me.mu_confirm.Text = "Dialogue window"
         '
         'ToolStripSeparator11
         '
@@ -447,35 +447,35 @@ Partial Class Main
         '
         'mu_Pla
         '
-        Me.mu_Pla.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mu_kb, Me.balToolStripMenuItem, Me.mu_use, Me.ToolStripSeparator13, Me.mu_next, Me.mu_kc, Me.ToolStripSeparator14, Me.mu_kp, Me.mu_jp, Me.ToolStripSeparator15, Me.mu_sh_2, Me.mu_ra_2, Me.ToolStripSeparator16, Me.mu_speed, Me.ToolStripSeparator19, Me.mu_pb, Me.VolUp, Me.VolDown, Me.MuteToolStripMenuItem3})
+        Me.mu_Pla.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mu_play, Me.mu_pause, Me.mu_stop, Me.ToolStripSeparator13, Me.mu_next, Me.mu_prev, Me.ToolStripSeparator14, Me.mu_skipBack, Me.mu_skipForward, Me.ToolStripSeparator15, Me.mu_sh_2, Me.mu_ra_2, Me.ToolStripSeparator16, Me.mu_speed, Me.ToolStripSeparator19, Me.mu_pb, Me.VolUp, Me.VolDown, Me.MuteToolStripMenuItem})
         Me.mu_Pla.Name = "mu_PlaToolStripMenuItem"
         Me.mu_Pla.Size = New System.Drawing.Size(41, 20)
         Me.mu_Pla.Text = "Playback"
         '
-        'mu_kb
+        'mu_play
         '
-        Me.mu_kb.Enabled = False
-        Me.mu_kb.Name = "mu_kbToolStripMenuItem"
-        Me.mu_kb.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
-        Me.mu_kb.Size = New System.Drawing.Size(213, 22)
-        Me.mu_kb.Text = "Play"
+        Me.mu_play.Enabled = False
+        Me.mu_play.Name = "mu_kbToolStripMenuItem"
+        Me.mu_play.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
+        Me.mu_play.Size = New System.Drawing.Size(213, 22)
+        Me.mu_play.Text = "Play"
         '
-        'balToolStripMenuItem
+        'mu_pause
         '
-        Me.balToolStripMenuItem.Enabled = False
-        Me.balToolStripMenuItem.Name = "balToolStripMenuItem"
-        Me.balToolStripMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
+        Me.mu_pause.Enabled = False
+        Me.mu_pause.Name = "mu_pause"
+        Me.mu_pause.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
                         Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
-        Me.balToolStripMenuItem.Size = New System.Drawing.Size(213, 22)
-        Me.balToolStripMenuItem.Text = "Pause"
+        Me.mu_pause.Size = New System.Drawing.Size(213, 22)
+        Me.mu_pause.Text = "Pause"
         '
-        'mu_use
+        'mu_stop
         '
-        Me.mu_use.Enabled = False
-        Me.mu_use.Name = "mu_useToolStripMenuItem"
-        Me.mu_use.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
-        Me.mu_use.Size = New System.Drawing.Size(213, 22)
-        Me.mu_use.Text = "Stop"
+        Me.mu_stop.Enabled = False
+        Me.mu_stop.Name = "mu_useToolStripMenuItem"
+        Me.mu_stop.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
+        Me.mu_stop.Size = New System.Drawing.Size(213, 22)
+        Me.mu_stop.Text = "Stop"
         '
         'ToolStripSeparator13
         '
@@ -490,33 +490,33 @@ Partial Class Main
         Me.mu_next.Size = New System.Drawing.Size(213, 22)
         Me.mu_next.Text = "Next Track"
         '
-        'mu_kc
+        'mu_prev
         '
-        Me.mu_kc.Name = "mu_kcToolStripMenuItem"
-        Me.mu_kc.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.B), System.Windows.Forms.Keys)
-        Me.mu_kc.Size = New System.Drawing.Size(213, 22)
-        Me.mu_kc.Text = "Previous Track"
+        Me.mu_prev.Name = "mu_kcToolStripMenuItem"
+        Me.mu_prev.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.B), System.Windows.Forms.Keys)
+        Me.mu_prev.Size = New System.Drawing.Size(213, 22)
+        Me.mu_prev.Text = "Previous Track"
         '
         'ToolStripSeparator14
         '
         Me.ToolStripSeparator14.Name = "ToolStripSeparator14"
         Me.ToolStripSeparator14.Size = New System.Drawing.Size(210, 6)
         '
-        'mu_kp
+        'mu_skipBack
         '
-        Me.mu_kp.Name = "mu_kpToolStripMenuItem"
-        Me.mu_kp.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
+        Me.mu_skipBack.Name = "mu_kpToolStripMenuItem"
+        Me.mu_skipBack.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
                         Or System.Windows.Forms.Keys.B), System.Windows.Forms.Keys)
-        Me.mu_kp.Size = New System.Drawing.Size(213, 22)
-        Me.mu_kp.Text = "Skip Backward"
+        Me.mu_skipBack.Size = New System.Drawing.Size(213, 22)
+        Me.mu_skipBack.Text = "Skip Backward"
         '
-        'mu_jp
+        'mu_skipForward
         '
-        Me.mu_jp.Name = "mu_jpToolStripMenuItem"
-        Me.mu_jp.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
+        Me.mu_skipForward.Name = "mu_jpToolStripMenuItem"
+        Me.mu_skipForward.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
                         Or System.Windows.Forms.Keys.F), System.Windows.Forms.Keys)
-        Me.mu_jp.Size = New System.Drawing.Size(213, 22)
-        Me.mu_jp.Text = "Skip Forward"
+        Me.mu_skipForward.Size = New System.Drawing.Size(213, 22)
+        Me.mu_skipForward.Text = "Skip Forward"
         '
         'ToolStripSeparator15
         '
@@ -589,7 +589,7 @@ Partial Class Main
         '
         'mu_Tools
         '
-        Me.mu_Tools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.openFileToolStripMenuItem, Me.saveFileToolStripMenuItem, Me.SearchToolStripMenuItem, Me.StatsToolStripMenuItem, Me.AboutToolStripMenuItem, Me.ReadMeToolStripMenuItem1})
+        Me.mu_Tools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.openFileToolStripMenuItem, Me.saveFileToolStripMenuItem, Me.SearchToolStripMenuItem, Me.StatsToolStripMenuItem, Me.AboutToolStripMenuItem, Me.ReadMeToolStripMenuItem})
         Me.mu_Tools.Name = "mu_ToolsToolStripMenuItem"
         Me.mu_Tools.Size = New System.Drawing.Size(44, 20)
         Me.mu_Tools.Text = "Tools"
@@ -636,16 +636,16 @@ Partial Class Main
         Me.rbPlaylist.Text = "Repeat Playlist"
         Me.rbPlaylist.UseVisualStyleBackColor = True
         '
-        'lbxRre
+        'lbPaths
         '
-        Me.lbxRre.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbxRre.FormattingEnabled = True
-        Me.lbxRre.ItemHeight = 15
-        Me.lbxRre.Location = New System.Drawing.Point(239, 425)
-        Me.lbxRre.Name = "lbxRre"
-        Me.lbxRre.Size = New System.Drawing.Size(10, 4)
-        Me.lbxRre.TabIndex = 13
-        Me.lbxRre.Visible = False
+        Me.lbPaths.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbPaths.FormattingEnabled = True
+        Me.lbPaths.ItemHeight = 15
+        Me.lbPaths.Location = New System.Drawing.Point(239, 425)
+        Me.lbPaths.Name = "lbPaths"
+        Me.lbPaths.Size = New System.Drawing.Size(10, 4)
+        Me.lbPaths.TabIndex = 13
+        Me.lbPaths.Visible = False
         '
         'lblFreeSpace
         '
@@ -703,26 +703,26 @@ Partial Class Main
         Me.ToolTip1.SetToolTip(Me.btnPrevious, "previous track")
         Me.btnPrevious.UseVisualStyleBackColor = True
         '
-        'lblPlayMode
+        'lblVolume
         '
-        Me.lblPlayMode.AutoSize = True
-        Me.lblPlayMode.BackColor = System.Drawing.Color.Transparent
-        Me.lblPlayMode.Location = New System.Drawing.Point(12, 17)
-        Me.lblPlayMode.Name = "lblPlayMode"
-        Me.lblPlayMode.Size = New System.Drawing.Size(33, 13)
-        Me.lblPlayMode.TabIndex = 21
-        Me.lblPlayMode.Text = "100%"
+        Me.lblVolume.AutoSize = True
+        Me.lblVolume.BackColor = System.Drawing.Color.Transparent
+        Me.lblVolume.Location = New System.Drawing.Point(12, 17)
+        Me.lblVolume.Name = "lblVolume"
+        Me.lblVolume.Size = New System.Drawing.Size(33, 13)
+        Me.lblVolume.TabIndex = 21
+        Me.lblVolume.Text = "100%"
         '
-        'tSeekBar
+        'volumeBar
         '
-        Me.tSeekBar.AutoSize = False
-        Me.tSeekBar.Location = New System.Drawing.Point(8, 32)
-        Me.tSeekBar.Maximum = 100
-        Me.tSeekBar.Name = "tSeekBar"
-        Me.tSeekBar.Size = New System.Drawing.Size(221, 23)
-        Me.tSeekBar.TabIndex = 19
-        Me.tSeekBar.TickStyle = System.Windows.Forms.TickStyle.None
-        Me.tSeekBar.Value = 100
+        Me.volumeBar.AutoSize = False
+        Me.volumeBar.Location = New System.Drawing.Point(8, 32)
+        Me.volumeBar.Maximum = 100
+        Me.volumeBar.Name = "volumeBar"
+        Me.volumeBar.Size = New System.Drawing.Size(221, 23)
+        Me.volumeBar.TabIndex = 19
+        Me.volumeBar.TickStyle = System.Windows.Forms.TickStyle.None
+        Me.volumeBar.Value = 100
         '
         'btnPause
         '
@@ -748,17 +748,17 @@ Partial Class Main
         Me.ToolTip1.SetToolTip(Me.btnStop, "stop")
         Me.btnStop.UseVisualStyleBackColor = True
         '
-        'btnFar
+        'btnForward
         '
-        Me.btnFar.Enabled = False
-        Me.btnFar.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me.btnFar.Image = CType(resources.GetObject("btnFar.Image"), System.Drawing.Image)
-        Me.btnFar.Location = New System.Drawing.Point(186, 156)
-        Me.btnFar.Name = "btnFar"
-        Me.btnFar.Size = New System.Drawing.Size(62, 23)
-        Me.btnFar.TabIndex = 28
-        Me.ToolTip1.SetToolTip(Me.btnFar, "fast forward")
-        Me.btnFar.UseVisualStyleBackColor = True
+        Me.btnForward.Enabled = False
+        Me.btnForward.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.btnForward.Image = CType(resources.GetObject("btnForward.Image"), System.Drawing.Image)
+        Me.btnForward.Location = New System.Drawing.Point(186, 156)
+        Me.btnForward.Name = "btnForward"
+        Me.btnForward.Size = New System.Drawing.Size(62, 23)
+        Me.btnForward.TabIndex = 28
+        Me.ToolTip1.SetToolTip(Me.btnForward, "fast forward")
+        Me.btnForward.UseVisualStyleBackColor = True
         '
         'btnRewind
         '
@@ -804,8 +804,8 @@ Partial Class Main
         '
         'GroupBox2
         '
-        Me.GroupBox2.Controls.Add(Me.lblPlayMode)
-        Me.GroupBox2.Controls.Add(Me.tSeekBar)
+        Me.GroupBox2.Controls.Add(Me.lblVolume)
+        Me.GroupBox2.Controls.Add(Me.volumeBar)
         Me.GroupBox2.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.GroupBox2.Location = New System.Drawing.Point(12, 221)
         Me.GroupBox2.Name = "GroupBox2"
@@ -919,10 +919,10 @@ Partial Class Main
         Me.VolDown.Name = "VolDown"
         Me.VolDown.Text = "Volume Down"
         '
-        'MuteToolStripMenuItem3
+        'MuteToolStripMenuItem
         '
-        Me.MuteToolStripMenuItem3.Name = "MuteToolStripMenuItem3"
-        Me.MuteToolStripMenuItem3.Text = "Mute"
+        Me.MuteToolStripMenuItem.Name = "MuteToolStripMenuItem"
+        Me.MuteToolStripMenuItem.Text = "Mute"
         '
         'SearchToolStripMenuItem
         '
@@ -939,10 +939,10 @@ Partial Class Main
         Me.AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
         Me.AboutToolStripMenuItem.Text = "About"
         '
-        'ReadMeToolStripMenuItem1
+        'ReadMeToolStripMenuItem
         '
-        Me.ReadMeToolStripMenuItem1.Name = "ReadMeToolStripMenuItem1"
-        Me.ReadMeToolStripMenuItem1.Text = "ReadMe"
+        Me.ReadMeToolStripMenuItem.Name = "ReadMeToolStripMenuItem"
+        Me.ReadMeToolStripMenuItem.Text = "ReadMe"
         '
         'OpenFileDialog1
         '
@@ -962,7 +962,7 @@ Partial Class Main
         Me.ClientSize = New System.Drawing.Size(260, 239)
         Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.btnRewind)
-        Me.Controls.Add(Me.btnFar)
+        Me.Controls.Add(Me.btnForward)
         Me.Controls.Add(Me.btnStop)
         Me.Controls.Add(Me.pictureBox)
         Me.Controls.Add(Me.btnPause)
@@ -976,7 +976,7 @@ Partial Class Main
         Me.Controls.Add(Me.btnEject)
         Me.Controls.Add(Me.btnNext)
         Me.Controls.Add(Me.MenuStrip1)
-        Me.Controls.Add(Me.lbxRre)
+        Me.Controls.Add(Me.lbPaths)
         Me.Controls.Add(Me.AxWindowsMediaPlayer1)
         Me.Controls.Add(Me.MiniMode)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -990,7 +990,7 @@ Partial Class Main
         Me.ItemsMenu.ResumeLayout(False)
         Me.MenuStrip1.ResumeLayout(False)
         Me.MenuStrip1.PerformLayout()
-        CType(Me.tSeekBar, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.volumeBar, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox3.ResumeLayout(False)
         Me.GroupBox3.PerformLayout()
         Me.GroupBox2.ResumeLayout(False)
@@ -1013,28 +1013,28 @@ Partial Class Main
     Friend WithEvents mu_File As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mu_Exi As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mu_Tools As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mu_ma As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_mini As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mu_window As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mu_fo As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenPlaylistDialog As System.Windows.Forms.OpenFileDialog
     Friend WithEvents rbTrack As System.Windows.Forms.RadioButton
     Friend WithEvents RadioWithoutStreamInfo As System.Windows.Forms.RadioButton
     Friend WithEvents ItemsMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AudioFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RemoveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ClearToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents lbxRre As System.Windows.Forms.ListBox
+    Friend WithEvents PlaylistToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VideoFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lbPaths As System.Windows.Forms.ListBox
     Friend WithEvents lblSonginfo As System.Windows.Forms.Label
     Friend WithEvents btnPrevious As System.Windows.Forms.Button
     Friend WithEvents btnPause As System.Windows.Forms.Button
     Friend WithEvents btnStop As System.Windows.Forms.Button
     Friend WithEvents btnNext As System.Windows.Forms.Button
-    Friend WithEvents lblPlayMode As System.Windows.Forms.Label
-    Friend WithEvents tSeekBar As System.Windows.Forms.TrackBar
+    Friend WithEvents lblVolume As System.Windows.Forms.Label
+    Friend WithEvents volumeBar As System.Windows.Forms.TrackBar
     Friend WithEvents mu_Vie As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mu_ra As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_onTop As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents TimerCounter As System.Windows.Forms.Timer
     Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
@@ -1057,11 +1057,11 @@ Partial Class Main
     Friend WithEvents mu_ra_2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents lblFreeSpace As System.Windows.Forms.Label
     Friend WithEvents lblTimeCount As System.Windows.Forms.Label
-    Friend WithEvents mu_wa As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_confirm As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mu_speed As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mu_sh As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents btnFar As System.Windows.Forms.Button
+    Friend WithEvents btnForward As System.Windows.Forms.Button
     Friend WithEvents btnRewind As System.Windows.Forms.Button
     Friend WithEvents mu_tr As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mu_rep As System.Windows.Forms.ToolStripMenuItem
@@ -1070,14 +1070,14 @@ Partial Class Main
     Friend WithEvents mu_Las As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mu_Pla As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents mu_kb As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents balToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_play As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_pause As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents mu_use As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_stop As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents mu_kc As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mu_kp As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mu_jp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_prev As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_skipBack As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mu_skipForward As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mu_sh_2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mu_speedUp As System.Windows.Forms.ToolStripMenuItem
@@ -1103,11 +1103,11 @@ Partial Class Main
     Friend WithEvents MiniMode As System.Windows.Forms.Label
     Friend WithEvents VolUp As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents VolDown As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MuteToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MuteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SearchToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents StatsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ReadMeToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReadMeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents VViideosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ViideosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CloseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -10,11 +10,11 @@ Partial Public Class Main
         ' Entries acting on the whole list need at least one item. On an empty list they are
         ' greyed out.
         If lbPlaylist.Items.Count = 0 Then
-            ToolStripMenuItem9.Enabled = False
+            PlaylistToolStripMenuItem.Enabled = False
             ClearToolStripMenuItem.Enabled = False
             ClearToolStripMenuItem.Enabled = False
         Else
-            ToolStripMenuItem9.Enabled = True
+            PlaylistToolStripMenuItem.Enabled = True
             ClearToolStripMenuItem.Enabled = True
             ClearToolStripMenuItem.Enabled = True
         End If

@@ -24,8 +24,8 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub AlwaysOnTopToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_ra.CheckedChanged
-        If mu_ra.Checked Then
+    Private Sub AlwaysOnTopToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_onTop.CheckedChanged
+        If mu_onTop.Checked Then
             Me.TopMost = True
         Else
             Me.TopMost = False
@@ -83,10 +83,10 @@ Partial Public Class Main
             If lbPlaylist.SelectedIndex > 0 Then
                 lbPlaylist.SelectedIndex = lbPlaylist.SelectedIndex - 1
                 Dim Index% = lbPlaylist.SelectedIndex
-                lbxRre.SelectedIndex = Index%
-                ' lbxRre must stay aligned index for index with lbPlaylist, because the path
-                ' played is read from lbxRre at the visible selection's index.
-                AxWindowsMediaPlayer1.URL = lbxRre.SelectedItem
+                lbPaths.SelectedIndex = Index%
+                ' lbPaths must stay aligned index for index with lbPlaylist, because the path
+                ' played is read from lbPaths at the visible selection's index.
+                AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                 timerSeekBar.Enabled = True
             End If
         Catch ex As Exception
@@ -100,8 +100,8 @@ Partial Public Class Main
             ' the current track playing.
             lbPlaylist.SelectedIndex = lbPlaylist.SelectedIndex + 1
             Dim Index% = lbPlaylist.SelectedIndex
-            lbxRre.SelectedIndex = Index%
-            AxWindowsMediaPlayer1.URL = lbxRre.SelectedItem
+            lbPaths.SelectedIndex = Index%
+            AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
             timerSeekBar.Enabled = True
         Catch ex As Exception
             Exit Sub
@@ -109,7 +109,7 @@ Partial Public Class Main
     End Sub
 
     Private Sub ExitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_Exi.Click
-        If mu_wa.Checked = True Then
+        If mu_confirm.Checked = True Then
             Dim result As MsgBoxResult = MsgBox("Are You Sure You Want To Exit?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Exit?")
             If result = vbYes Then
                 ' The tray icon is hidden before Close so it does not stay in the notification
@@ -123,7 +123,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub ReadMeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles openFileToolStripMenuItem.Click
+    Private Sub openFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles openFileToolStripMenuItem.Click
         pvURL.Show()
     End Sub
 
@@ -131,7 +131,7 @@ Partial Public Class Main
         songSelect = lbPlaylist.Items.Count
         If songSelect > 0 And lbPlaylist.SelectedIndex > -1 Then
             Dim Index% = lbPlaylist.SelectedIndex
-            lbxRre.SelectedIndex = Index%
+            lbPaths.SelectedIndex = Index%
             Try
                 ' Shows the path of the player's current media. When nothing is loaded,
                 ' currentMedia is Nothing and the catch shows the error box.
@@ -150,7 +150,7 @@ Partial Public Class Main
 
 #Region "Player Buttons"
 
-    Private Sub BtnFF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFar.Click
+    Private Sub BtnFF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnForward.Click
         AxWindowsMediaPlayer1.Ctlcontrols.fastForward()
         ' Play and pause stay disabled while scanning. btnpause_Click enables them again.
         btnPause.Enabled = False
@@ -218,8 +218,8 @@ Partial Public Class Main
                 btnPause.Enabled = True
             Else
                 Dim Index% = lbPlaylist.SelectedIndex
-                lbxRre.SelectedIndex = Index%
-                AxWindowsMediaPlayer1.URL = lbxRre.SelectedItem
+                lbPaths.SelectedIndex = Index%
+                AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                 btnNext.Enabled = True
                 timerSeekBar.Enabled = True
             End If
@@ -232,7 +232,7 @@ Partial Public Class Main
         timerPlayer.Enabled = False
         btnPause.Enabled = True
         btnPlay.Enabled = True
-        btnFar.Enabled = True
+        btnForward.Enabled = True
     End Sub
 
     Private Sub btnstop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
@@ -246,28 +246,28 @@ Partial Public Class Main
 #End Region
 
 #Region "Next/Back Timers"
-    Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_jp.Click
+    Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_skipForward.Click
         Try
             ' Same step as btnnext. Past the last item the setter throws and the catch ends the
             ' tick with nothing changed.
             lbPlaylist.SelectedIndex = lbPlaylist.SelectedIndex + 1
             Dim Index% = lbPlaylist.SelectedIndex
-            lbxRre.SelectedIndex = Index%
-            AxWindowsMediaPlayer1.URL = lbxRre.SelectedItem
+            lbPaths.SelectedIndex = Index%
+            AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
             timerSeekBar.Enabled = True
         Catch ex As Exception
             Exit Sub
         End Try
     End Sub
 
-    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_kp.Click
+    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_skipBack.Click
         Try
             ' The > 0 guard keeps the first item from stepping to index -1.
             If lbPlaylist.SelectedIndex > 0 Then
                 lbPlaylist.SelectedIndex = lbPlaylist.SelectedIndex - 1
                 Dim Index% = lbPlaylist.SelectedIndex
-                lbxRre.SelectedIndex = Index%
-                AxWindowsMediaPlayer1.URL = lbxRre.SelectedItem
+                lbPaths.SelectedIndex = Index%
+                AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                 timerSeekBar.Enabled = True
             End If
         Catch ex As Exception
@@ -283,11 +283,11 @@ Partial Public Class Main
 
 #Region "FF/RW/Asynch Timers"
 
-    Private Sub btnFF_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFar.MouseDown
+    Private Sub btnFF_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnForward.MouseDown
         AxWindowsMediaPlayer1.Ctlcontrols.fastForward()
         btnPause.Enabled = False
         btnPlay.Enabled = False
-        btnFar.Enabled = False
+        btnForward.Enabled = False
     End Sub
 
     Private Sub btnRW_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRewind.MouseDown
@@ -297,22 +297,22 @@ Partial Public Class Main
 #End Region
 
 #Region "Volume Controls"
-    Private Sub btnMute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MuteToolStripMenuItem3.Click
+    Private Sub btnMute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MuteToolStripMenuItem.Click
         ' Muted is the only toggle state. The volume controls stay disabled for as long as it is
         ' True.
         If Not Muted Then
             AxWindowsMediaPlayer1.settings.mute = True
-            MuteToolStripMenuItem3.Checked = True
+            MuteToolStripMenuItem.Checked = True
             VolDown.Enabled = False
             VolUp.Enabled = False
-            tSeekBar.Enabled = False
+            volumeBar.Enabled = False
             Muted = True
         Else
             AxWindowsMediaPlayer1.settings.mute = False
-            MuteToolStripMenuItem3.Checked = False
+            MuteToolStripMenuItem.Checked = False
             VolDown.Enabled = True
             VolUp.Enabled = True
-            tSeekBar.Enabled = True
+            volumeBar.Enabled = True
             Muted = False
         End If
 
@@ -325,15 +325,15 @@ Partial Public Class Main
     Private Sub btnUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolUp.Click
         ' The volume is read back from the player instead of reusing the computed value, so the
         ' slider always shows what the player holds.
-        AxWindowsMediaPlayer1.settings.volume = tSeekBar.Value + 10
-        tSeekBar.Value = AxWindowsMediaPlayer1.settings.volume
-        lblPlayMode.Text = tSeekBar.Value & "%"
+        AxWindowsMediaPlayer1.settings.volume = volumeBar.Value + 10
+        volumeBar.Value = AxWindowsMediaPlayer1.settings.volume
+        lblVolume.Text = volumeBar.Value & "%"
     End Sub
 
     Private Sub btndown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolDown.Click
-        AxWindowsMediaPlayer1.settings.volume = tSeekBar.Value - 10
-        tSeekBar.Value = AxWindowsMediaPlayer1.settings.volume
-        lblPlayMode.Text = tSeekBar.Value & "%"
+        AxWindowsMediaPlayer1.settings.volume = volumeBar.Value - 10
+        volumeBar.Value = AxWindowsMediaPlayer1.settings.volume
+        lblVolume.Text = volumeBar.Value & "%"
     End Sub
 
 #End Region
@@ -341,7 +341,7 @@ Partial Public Class Main
 #Region "Adding Music To the List"
     Private Sub AddMusicToListBox(ByVal fname As String)
         lbPlaylist.Items.Add(Path.GetFileNameWithoutExtension(fname))
-        lbxRre.Items.Add(fname)
+        lbPaths.Items.Add(fname)
     End Sub
 
     Private Sub AddFilesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_fo.Click
@@ -380,9 +380,9 @@ Partial Public Class Main
         Dim lbitems As System.Collections.ArrayList
         lbitems = New System.Collections.ArrayList(lb.Items)
         ' The paths are dealt in the same order, so each name keeps its own file.
-        Dim paths As New System.Collections.ArrayList(lbxRre.Items)
+        Dim paths As New System.Collections.ArrayList(lbPaths.Items)
         lb.Items.Clear()
-        lbxRre.Items.Clear()
+        lbPaths.Items.Clear()
         Dim nindex As Integer
         Do While lbitems.Count > 0
             ' Random.Next excludes its upper bound, so nindex is always a valid index. With 3
@@ -392,7 +392,7 @@ Partial Public Class Main
 
             lb.Items.Add(lbitems(nindex))
             lbitems.RemoveAt(nindex)
-            lbxRre.Items.Add(paths(nindex))
+            lbPaths.Items.Add(paths(nindex))
             paths.RemoveAt(nindex)
         Loop
         lb.EndUpdate()
@@ -410,7 +410,7 @@ Partial Public Class Main
 
 #Region "Misc. Functions"
 
-    Private Sub btnaxe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem9.Click
+    Private Sub btnaxe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaylistToolStripMenuItem.Click
         MsgBox("There Are " & lbPlaylist.Items.Count, MsgBoxStyle.Information, "Library")
 
     End Sub
@@ -447,8 +447,8 @@ Partial Public Class Main
 #End Region
 
 #Region "Click to minimize, click to restore"
-    Private Sub IconClickToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_ma.CheckedChanged
-        If mu_ma.Checked = True Then
+    Private Sub IconClickToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_mini.CheckedChanged
+        If mu_mini.Checked = True Then
             ' Acts only if the form is already minimized when the option is checked.
             If WindowState = FormWindowState.Minimized Then
                 Me.Hide()
@@ -472,19 +472,19 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub MiniModeToolStripMenuItem1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_ma.CheckedChanged
-        My.Settings.mini = mu_ma.Checked
+    Private Sub MiniModeToolStripMenuItem1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_mini.CheckedChanged
+        My.Settings.mini = mu_mini.Checked
     End Sub
 
     Private Sub Main_FormClosing(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.FormClosing
         My.Settings.Save()
     End Sub
 
-    Private Sub ConfirmOnExitToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_wa.CheckedChanged
-        My.Settings.confirm = mu_wa.Checked
+    Private Sub ConfirmOnExitToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_confirm.CheckedChanged
+        My.Settings.confirm = mu_confirm.Checked
     End Sub
 
-    Private Sub ReadMeToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadMeToolStripMenuItem1.Click
+    Private Sub ReadMeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadMeToolStripMenuItem.Click
         Try
             Dim readmeDir As String
             ' Replace ignores case, so "bin\Debug" is taken out too. A startup path without that
@@ -514,7 +514,7 @@ Partial Public Class Main
 #End Region
 
 #Region "Mini Player Animator"
-    Private Sub ToolStripMenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_ma.Click
+    Private Sub ToolStripMenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_mini.Click
         ' MiniMode.Text holds the state as the string "True" or "False". Any other text makes this
         ' do nothing.
         If MiniMode.Text = "True" Then

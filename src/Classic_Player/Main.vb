@@ -27,7 +27,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
             ' Paths are added after the names and in the same order, so index i names the same
             ' file in both lists.
             For j As Integer = 0 To Files.Length - 1
-                lbxRre.Items.Add(Files(j))
+                lbPaths.Items.Add(Files(j))
             Next
         End If
     End Sub
@@ -37,7 +37,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
         Try
             mu_next.Enabled = True
             RemoveToolStripMenuItem.Enabled = True
-            mu_use.Enabled = True
+            mu_stop.Enabled = True
 
             dlength = lbPlaylist.Items.Count
             If dlength > 0 And lbPlaylist.SelectedIndex > -1 Then
@@ -45,17 +45,17 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
                 If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPaused Then
                     AxWindowsMediaPlayer1.Ctlcontrols.play()
                     btnPlay.Enabled = True
-                    balToolStripMenuItem.Enabled = True
+                    mu_pause.Enabled = True
                 Else
                     Try
                         Dim b As Integer = lbPlaylist.SelectedIndex
-                        ' Copying the index into lbxRre makes SelectedItem the full path the
+                        ' Copying the index into lbPaths makes SelectedItem the full path the
                         ' player needs.
-                        lbxRre.SelectedIndex = b
-                        AxWindowsMediaPlayer1.URL = lbxRre.SelectedItem
+                        lbPaths.SelectedIndex = b
+                        AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                         CPNotifyIcon.Text = "Now Playing: " + (AxWindowsMediaPlayer1.currentMedia.name)
                         btnPlay.Enabled = True
-                        mu_kb.Enabled = False
+                        mu_play.Enabled = False
                     Catch ex As Exception
                     End Try
                 End If
@@ -68,14 +68,14 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
         If e.KeyCode = Keys.Delete And dlength > 0 And lbPlaylist.SelectedIndex > -1 Then
 
             Dim g As Integer = lbPlaylist.SelectedIndex
-            lbxRre.SelectedIndex = g
-            ' lbPlaylist (display names) and lbxRre (full paths) are parallel lists, so every
+            lbPaths.SelectedIndex = g
+            ' lbPlaylist (display names) and lbPaths (full paths) are parallel lists, so every
             ' removal must hit the same index in both or later selections will load the wrong
             ' file.
             lbPlaylist.Items.RemoveAt(lbPlaylist.SelectedIndex)
-            ' lbxRre.SelectedIndex was set from lbPlaylist before the removal above, so this
+            ' lbPaths.SelectedIndex was set from lbPlaylist before the removal above, so this
             ' removes the matching path.
-            lbxRre.Items.RemoveAt(lbxRre.SelectedIndex)
+            lbPaths.Items.RemoveAt(lbPaths.SelectedIndex)
         End If
     End Sub
     Private Sub ListBox_DragEnter(ByVal sender As System.Object, _
@@ -87,7 +87,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
     End Sub
     Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim delqitem As MsgBoxResult
-        If mu_wa.Checked Then
+        If mu_confirm.Checked Then
             delqitem = MsgBox("Are you sure you want to close Classic Player?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Close?")
             ' 6 and 7 are the Yes and No values of MsgBoxResult. End stops the process at once
             ' without further form events.
@@ -105,9 +105,9 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
         End If
     End Sub
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        mu_ma.Checked = My.Settings.mini
+        mu_mini.Checked = My.Settings.mini
         ' This setting decides whether closing asks for confirmation.
-        mu_wa.Checked = My.Settings.confirm
+        mu_confirm.Checked = My.Settings.confirm
         ' The player always starts at full volume, whatever the volume bar shows.
         AxWindowsMediaPlayer1.settings.volume = 100
         Game_Started = True
@@ -127,8 +127,8 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
                     ' leaves playback stopped at the end of the list.
                     lbPlaylist.SelectedIndex = lbPlaylist.SelectedIndex + 1
                     Dim b As Integer = lbPlaylist.SelectedIndex
-                    lbxRre.SelectedIndex = b
-                    AxWindowsMediaPlayer1.URL = lbxRre.SelectedItem
+                    lbPaths.SelectedIndex = b
+                    AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                 End If
             Catch DontCare As Exception
             End Try
@@ -141,9 +141,9 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
                 If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsStopped Then
                     lbPlaylist.SelectedIndex = lbPlaylist.SelectedIndex
                     Dim c As Integer = lbPlaylist.SelectedIndex
-                    lbxRre.SelectedIndex = c
-                    lbxRre.SelectedIndex = lbxRre.SelectedIndex
-                    AxWindowsMediaPlayer1.URL = lbxRre.SelectedItem
+                    lbPaths.SelectedIndex = c
+                    lbPaths.SelectedIndex = lbPaths.SelectedIndex
+                    AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                 Else
                     Game_Started = True
                 End If
@@ -160,8 +160,8 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
                 If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsStopped And lbPlaylist.SelectedIndex = dlength Then
                     lbPlaylist.SelectedIndex = 0
                     Dim a As Integer = lbPlaylist.SelectedIndex
-                    lbxRre.SelectedIndex = a
-                    AxWindowsMediaPlayer1.URL = lbxRre.SelectedItem
+                    lbPaths.SelectedIndex = a
+                    AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                 Else
                     Game_Started = True
                 End If
@@ -174,14 +174,14 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
                 If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsStopped Then
                     lbPlaylist.SelectedIndex = lbPlaylist.SelectedIndex + 1
                     Dim d As Integer = lbPlaylist.SelectedIndex
-                    lbxRre.SelectedIndex = d
-                    AxWindowsMediaPlayer1.URL = lbxRre.SelectedItem
+                    lbPaths.SelectedIndex = d
+                    AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                 End If
             Catch DontCare As Exception
             End Try
         End If
     End Sub
-    Private Sub PlaySong_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_kb.Click
+    Private Sub PlaySong_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_play.Click
         mu_next.Enabled = True
         RemoveToolStripMenuItem.Enabled = True
         dlength = lbPlaylist.Items.Count
@@ -189,17 +189,17 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
             If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPaused Then
                 AxWindowsMediaPlayer1.Ctlcontrols.play()
                 btnPlay.Enabled = True
-                balToolStripMenuItem.Enabled = True
+                mu_pause.Enabled = True
             Else
                 Dim a As Integer = lbPlaylist.SelectedIndex
-                lbxRre.SelectedIndex = a
-                AxWindowsMediaPlayer1.URL = lbxRre.SelectedItem
+                lbPaths.SelectedIndex = a
+                AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                 btnPlay.Enabled = True
-                mu_kb.Enabled = False
+                mu_play.Enabled = False
             End If
         End If
     End Sub
-    Private Sub stop_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_use.Click
+    Private Sub stop_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_stop.Click
         AxWindowsMediaPlayer1.Ctlcontrols.stop()
         btnPlay.Enabled = False
         RemoveToolStripMenuItem.Enabled = False
@@ -208,8 +208,8 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
         dlength = lbPlaylist.Items.Count
         If dlength > 0 And lbPlaylist.SelectedIndex > -1 Then
             Dim b As Integer = lbPlaylist.SelectedIndex
-            lbxRre.SelectedIndex = b
-            lbxRre.Items.RemoveAt(lbxRre.SelectedIndex)
+            lbPaths.SelectedIndex = b
+            lbPaths.Items.RemoveAt(lbPaths.SelectedIndex)
             lbPlaylist.Items.RemoveAt(lbPlaylist.SelectedIndex)
             RemoveToolStripMenuItem.Enabled = False
 
@@ -220,18 +220,18 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
         If dlength > 0 Then
             ' Both lists are cleared together so no orphaned path or name is left behind.
             lbPlaylist.Items.Clear()
-            lbxRre.Items.Clear()
+            lbPaths.Items.Clear()
             ' Playback stops before the controls are disabled, so no track keeps playing with its
             ' controls greyed out.
             AxWindowsMediaPlayer1.Ctlcontrols.stop()
-            mu_kb.Enabled = False
-            mu_use.Enabled = False
+            mu_play.Enabled = False
+            mu_stop.Enabled = False
             RemoveToolStripMenuItem.Enabled = False
             VViideosToolStripMenuItem.Enabled = False
             mu_next.Enabled = False
             PreviousPlaylistToolStripMenuItem.Enabled = False
             HelpToolStripMenuItem.Enabled = False
-            mu_kb.Enabled = False
+            mu_play.Enabled = False
             mu_next.Enabled = False
             sSeekBar.Value = 0
             sSeekBar.Enabled = False
@@ -255,7 +255,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
             ToolStripStatusLabel2.Text = "No Songs Loaded"
         End If
     End Sub
-    Private Sub add_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem7.Click
+    Private Sub add_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AudioFileToolStripMenuItem.Click
         ' The FileOk handler adds the chosen files before ShowDialog returns, so the duplicate
         ' pass below sees them.
         OpenPlaylistDialog.ShowDialog()
@@ -269,7 +269,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
                         If lbPlaylist.Items(r) = ckch Then
                             Dim chktitle As String = "Already Added - " & lbPlaylist.Items(r)
                             lbPlaylist.Items.RemoveAt(r)
-                            lbxRre.Items.RemoveAt(r)
+                            lbPaths.Items.RemoveAt(r)
                             MsgBox("The file: " & chktitle & ", can only be added once!", MsgBoxStyle.Exclamation)
                         End If
                     Next
@@ -284,7 +284,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
             ' SafeFileNames are names without folders and FileNames are full paths, both in the
             ' same order, so the two lists stay aligned.
             lbPlaylist.Items.AddRange(OpenPlaylistDialog.SafeFileNames)
-            lbxRre.Items.AddRange(OpenPlaylistDialog.filenames)
+            lbPaths.Items.AddRange(OpenPlaylistDialog.filenames)
             ' With nothing selected (-1) this selects the first entry; an out-of-range index
             ' throws and is ignored.
             lbPlaylist.SelectedIndex += 1
@@ -299,13 +299,13 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
             If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPaused Then
                 AxWindowsMediaPlayer1.Ctlcontrols.play()
                 btnPlay.Enabled = True
-                balToolStripMenuItem.Enabled = True
+                mu_pause.Enabled = True
             Else
                 Dim a As Integer = lbPlaylist.SelectedIndex
-                lbxRre.SelectedIndex = a
-                AxWindowsMediaPlayer1.URL = lbxRre.SelectedItem
+                lbPaths.SelectedIndex = a
+                AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                 btnPlay.Enabled = True
-                mu_kb.Enabled = False
+                mu_play.Enabled = False
             End If
         End If
     End Sub
@@ -322,77 +322,77 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
             ' selection unchanged.
             lbPlaylist.SelectedIndex += 1
             Dim a As Integer = lbPlaylist.SelectedIndex
-            lbxRre.SelectedIndex = a
-            AxWindowsMediaPlayer1.URL = lbxRre.SelectedItem
+            lbPaths.SelectedIndex = a
+            AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub Backbutton(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_kc.Click
+    Private Sub Backbutton(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_prev.Click
         Try
             ' The guard keeps the index from going below the first entry.
             If lbPlaylist.SelectedIndex > 0 Then
                 lbPlaylist.SelectedIndex -= 1
                 Dim a As Integer = lbPlaylist.SelectedIndex
-                lbxRre.SelectedIndex = a
-                AxWindowsMediaPlayer1.URL = lbxRre.SelectedItem
+                lbPaths.SelectedIndex = a
+                AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
             End If
         Catch ex As Exception
         End Try
     End Sub
     Private Sub ListBox2_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbPlaylist.MouseClick
-        ' The clicked name's index selects the matching path in lbxRre, and that file is loaded
+        ' The clicked name's index selects the matching path in lbPaths, and that file is loaded
         ' at once.
         lbPlaylist.SelectedItem = lbPlaylist.SelectedItem
         Dim a As Integer = lbPlaylist.SelectedIndex
-        lbxRre.SelectedIndex = a
-        AxWindowsMediaPlayer1.URL = lbxRre.SelectedItem
+        lbPaths.SelectedIndex = a
+        AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
     End Sub
     ''' <summary>
     ''' The volume bar value is passed straight through as the player volume and shown as a
     ''' percentage.
     ''' </summary>
-    Private Sub volumechanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tSeekBar.ValueChanged
-        AxWindowsMediaPlayer1.settings.volume() = tSeekBar.Value
-        lblPlayMode.Text = tSeekBar.Value & "%"
+    Private Sub volumechanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles volumeBar.ValueChanged
+        AxWindowsMediaPlayer1.settings.volume() = volumeBar.Value
+        lblVolume.Text = volumeBar.Value & "%"
     End Sub
     Private Sub changemedia(ByVal sender As System.Object, ByVal e As System.EventArgs)
         mu_next.Enabled = True
         RemoveToolStripMenuItem.Enabled = True
-        mu_use.Enabled = True
+        mu_stop.Enabled = True
         dlength = lbPlaylist.Items.Count
         If dlength > 0 And lbPlaylist.SelectedIndex > -1 Then
             If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPaused Then
                 AxWindowsMediaPlayer1.Ctlcontrols.play()
                 btnPlay.Enabled = True
-                balToolStripMenuItem.Enabled = True
+                mu_pause.Enabled = True
             Else
                 Dim a As Integer = lbPlaylist.SelectedIndex
-                lbxRre.SelectedIndex = a
-                AxWindowsMediaPlayer1.URL = lbxRre.SelectedItem
+                lbPaths.SelectedIndex = a
+                AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                 btnPlay.Enabled = True
-                mu_kb.Enabled = False
+                mu_play.Enabled = False
             End If
         End If
     End Sub
-    Private Sub pauseChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles balToolStripMenuItem.Click
+    Private Sub pauseChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_pause.Click
         AxWindowsMediaPlayer1.Ctlcontrols.pause()
         btnPlay.Enabled = True
         RemoveToolStripMenuItem.Enabled = False
-        mu_use.Enabled = False
-        balToolStripMenuItem.Enabled = True
-        mu_kb.Enabled = True
+        mu_stop.Enabled = False
+        mu_pause.Enabled = True
+        mu_play.Enabled = True
     End Sub
-    Private Sub stopChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_use.Click
+    Private Sub stopChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_stop.Click
         AxWindowsMediaPlayer1.Ctlcontrols.stop()
         timerPlayer.Enabled = False
         RemoveToolStripMenuItem.Enabled = False
-        mu_use.Enabled = False
-        balToolStripMenuItem.Enabled = False
+        mu_stop.Enabled = False
+        mu_pause.Enabled = False
         mu_next.Enabled = False
         btnPlay.Enabled = False
 
     End Sub
-    Private Sub add_sic_clck(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem8.Click
+    Private Sub add_sic_clck(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VideoFileToolStripMenuItem.Click
         OpenPlaylistDialog.ShowDialog()
         Try
             For c = 0 To lbPlaylist.Items.Count - 1
@@ -402,7 +402,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
                         If lbPlaylist.Items(m) = ckch Then
                             Dim chkfile As String = "Already Added - " & lbPlaylist.Items(m)
                             lbPlaylist.Items.RemoveAt(m)
-                            lbxRre.Items.RemoveAt(m)
+                            lbPaths.Items.RemoveAt(m)
                             MsgBox("The file: " & chkfile & ", can only be added once!", MsgBoxStyle.Exclamation)
                         End If
                     Next

@@ -12,9 +12,9 @@ Public Class pvURL
         Try
             Main.AxWindowsMediaPlayer1.URL = (TextBox1.Text)
             Main.AxWindowsMediaPlayer1.Ctlcontrols.play()
-            Main.balToolStripMenuItem.Enabled = True
-            Main.mu_use.Enabled = True
-            Main.mu_kb.Enabled = True
+            Main.mu_pause.Enabled = True
+            Main.mu_stop.Enabled = True
+            Main.mu_play.Enabled = True
             Me.Close()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error")
