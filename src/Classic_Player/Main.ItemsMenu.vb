@@ -6,7 +6,7 @@ Partial Public Class Main
     ''' Enabled states are recomputed on every opening, so each entry reflects the list as it is at
     ''' that moment rather than when it last changed.
     ''' </summary>
-    Private Sub ContextMenuStrip1_Opening(ByVal sender As Object, ByVal e As System.EventArgs) Handles ItemsMenu.Opening
+    Private Sub ItemsMenu_Opening(ByVal sender As Object, ByVal e As System.EventArgs) Handles ItemsMenu.Opening
         ' Entries acting on the whole list need at least one item. On an empty list they are
         ' greyed out.
         If lbPlaylist.Items.Count = 0 Then

@@ -24,7 +24,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub AlwaysOnTopToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_onTop.CheckedChanged
+    Private Sub mu_onTop_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_onTop.CheckedChanged
         If mu_onTop.Checked Then
             Me.TopMost = True
         Else
@@ -35,7 +35,7 @@ Partial Public Class Main
 
 #Region "Timer"
 
-    Private Sub Timer7_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timerSeekBar.Tick
+    Private Sub timerSeekBar_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timerSeekBar.Tick
         Try
             If AxWindowsMediaPlayer1.currentMedia Is Nothing Then
                 timerSeekBar.Enabled = False
@@ -60,16 +60,16 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub ProgBar_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles sSeekBar.MouseDown
+    Private Sub sSeekBar_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles sSeekBar.MouseDown
         ' timerSeekBar is held off while the bar is pressed and re-enabled on release.
         timerSeekBar.Enabled = False
     End Sub
 
-    Private Sub ProgBar_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sSeekBar.MouseEnter
+    Private Sub sSeekBar_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sSeekBar.MouseEnter
         timerSeekBar.Enabled = True
     End Sub
 
-    Private Sub ProgBar_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles sSeekBar.MouseUp
+    Private Sub sSeekBar_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles sSeekBar.MouseUp
         ' The bar value is in seconds, the same unit as currentPosition, so it can seek directly.
         AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = sSeekBar.Value
         timerSeekBar.Enabled = True
@@ -108,7 +108,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub ExitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_Exi.Click
+    Private Sub mu_Exi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_Exi.Click
         If mu_confirm.Checked = True Then
             Dim result As MsgBoxResult = MsgBox("Are You Sure You Want To Exit?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Exit?")
             If result = vbYes Then
@@ -127,7 +127,7 @@ Partial Public Class Main
         pvURL.Show()
     End Sub
 
-    Private Sub ListBox1_MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbPlaylist.MouseDoubleClick
+    Private Sub ShowFilePath(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbPlaylist.MouseDoubleClick
         songSelect = lbPlaylist.Items.Count
         If songSelect > 0 And lbPlaylist.SelectedIndex > -1 Then
             Dim Index% = lbPlaylist.SelectedIndex
@@ -150,14 +150,14 @@ Partial Public Class Main
 
 #Region "Player Buttons"
 
-    Private Sub BtnFF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnForward.Click
+    Private Sub btnForward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnForward.Click
         AxWindowsMediaPlayer1.Ctlcontrols.fastForward()
         ' Play and pause stay disabled while scanning. btnpause_Click enables them again.
         btnPause.Enabled = False
         btnPlay.Enabled = False
     End Sub
 
-    Private Sub btnRW_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRewind.Click
+    Private Sub btnRewind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRewind.Click
         AxWindowsMediaPlayer1.Ctlcontrols.fastReverse()
     End Sub
 
@@ -246,7 +246,7 @@ Partial Public Class Main
 #End Region
 
 #Region "Next/Back Timers"
-    Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_skipForward.Click
+    Private Sub mu_skipForward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_skipForward.Click
         Try
             ' Same step as btnnext. Past the last item the setter throws and the catch ends the
             ' tick with nothing changed.
@@ -260,7 +260,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_skipBack.Click
+    Private Sub mu_skipBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_skipBack.Click
         Try
             ' The > 0 guard keeps the first item from stepping to index -1.
             If lbPlaylist.SelectedIndex > 0 Then
@@ -283,21 +283,21 @@ Partial Public Class Main
 
 #Region "FF/RW/Asynch Timers"
 
-    Private Sub btnFF_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnForward.MouseDown
+    Private Sub btnForward_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnForward.MouseDown
         AxWindowsMediaPlayer1.Ctlcontrols.fastForward()
         btnPause.Enabled = False
         btnPlay.Enabled = False
         btnForward.Enabled = False
     End Sub
 
-    Private Sub btnRW_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRewind.MouseDown
+    Private Sub btnRewind_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRewind.MouseDown
         AxWindowsMediaPlayer1.Ctlcontrols.fastReverse()
     End Sub
 
 #End Region
 
 #Region "Volume Controls"
-    Private Sub btnMute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MuteToolStripMenuItem.Click
+    Private Sub MuteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MuteToolStripMenuItem.Click
         ' Muted is the only toggle state. The volume controls stay disabled for as long as it is
         ' True.
         If Not Muted Then
@@ -322,7 +322,7 @@ Partial Public Class Main
         mciSendString("", 0, 0, 0)
     End Sub
 
-    Private Sub btnUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolUp.Click
+    Private Sub VolUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolUp.Click
         ' The volume is read back from the player instead of reusing the computed value, so the
         ' slider always shows what the player holds.
         AxWindowsMediaPlayer1.settings.volume = volumeBar.Value + 10
@@ -330,7 +330,7 @@ Partial Public Class Main
         lblVolume.Text = volumeBar.Value & "%"
     End Sub
 
-    Private Sub btndown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolDown.Click
+    Private Sub VolDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolDown.Click
         AxWindowsMediaPlayer1.settings.volume = volumeBar.Value - 10
         volumeBar.Value = AxWindowsMediaPlayer1.settings.volume
         lblVolume.Text = volumeBar.Value & "%"
@@ -344,7 +344,7 @@ Partial Public Class Main
         lbPaths.Items.Add(fname)
     End Sub
 
-    Private Sub AddFilesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_fo.Click
+    Private Sub mu_fo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_fo.Click
         OpenFileDialog1.InitialDirectory = System.Environment.GetFolderPath(Environment.SpecialFolder.MyMusic)
         OpenFileDialog1.Filter = "MP3s,WAVs,WMAs and MIDIs|*.mp3;*.wav;*.wma;*.mid"
         If (OpenFileDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK) Then
@@ -398,7 +398,7 @@ Partial Public Class Main
         lb.EndUpdate()
     End Sub
 
-    Private Sub ShuffleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_sh.Click
+    Private Sub mu_sh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_sh.Click
         Try
             Call Shuffle(lbPlaylist)
         Catch ex As Exception
@@ -410,12 +410,12 @@ Partial Public Class Main
 
 #Region "Misc. Functions"
 
-    Private Sub btnaxe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaylistToolStripMenuItem.Click
+    Private Sub PlaylistToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaylistToolStripMenuItem.Click
         MsgBox("There Are " & lbPlaylist.Items.Count, MsgBoxStyle.Information, "Library")
 
     End Sub
 
-    Private Sub RepeatToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_md.CheckedChanged
+    Private Sub mu_md_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_md.CheckedChanged
         ' mu_tr and mu_rep are kept opposite, so exactly one is checked.
         If mu_md.Checked Then
             Repeat = True
@@ -433,7 +433,7 @@ Partial Public Class Main
         Search.Dispose()
     End Sub
 
-    Private Sub ListViewToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_pvd.CheckedChanged
+    Private Sub mu_pvd_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_pvd.CheckedChanged
         ' Exactly one of the list and list views is visible at a time.
         If mu_pvd.Checked = True Then
             lbPlaylist.Visible = False
@@ -447,7 +447,7 @@ Partial Public Class Main
 #End Region
 
 #Region "Click to minimize, click to restore"
-    Private Sub IconClickToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_mini.CheckedChanged
+    Private Sub HideWhenMinimized(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_mini.CheckedChanged
         If mu_mini.Checked = True Then
             ' Acts only if the form is already minimized when the option is checked.
             If WindowState = FormWindowState.Minimized Then
@@ -462,7 +462,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub NotifyIcon1_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles CPNotifyIcon.MouseClick
+    Private Sub CPNotifyIcon_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles CPNotifyIcon.MouseClick
         If WindowState = FormWindowState.Minimized Then
             ' The form is shown before WindowState is reset, because the minimized check above
             ' depends on that state.
@@ -472,7 +472,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub MiniModeToolStripMenuItem1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_mini.CheckedChanged
+    Private Sub mu_mini_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_mini.CheckedChanged
         My.Settings.mini = mu_mini.Checked
     End Sub
 
@@ -480,7 +480,7 @@ Partial Public Class Main
         My.Settings.Save()
     End Sub
 
-    Private Sub ConfirmOnExitToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_confirm.CheckedChanged
+    Private Sub mu_confirm_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_confirm.CheckedChanged
         My.Settings.confirm = mu_confirm.Checked
     End Sub
 
@@ -498,7 +498,7 @@ Partial Public Class Main
 #End Region
 
 #Region "Notify Icon Stuff"
-    Private Sub NotifyIcon1_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CPNotifyIcon.MouseMove
+    Private Sub CPNotifyIcon_MouseMove(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CPNotifyIcon.MouseMove
         Try
             If AxWindowsMediaPlayer1.playState = 3 Then
                 ' NotifyIcon.Text is limited to 63 characters in .NET Framework, and longer text
@@ -514,7 +514,7 @@ Partial Public Class Main
 #End Region
 
 #Region "Mini Player Animator"
-    Private Sub ToolStripMenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_mini.Click
+    Private Sub mu_mini_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_mini.Click
         ' MiniMode.Text holds the state as the string "True" or "False". Any other text makes this
         ' do nothing.
         If MiniMode.Text = "True" Then

@@ -11,7 +11,7 @@ Partial Public Class Main
     Dim fi As FileInfo
     Private Files() As String
     Private SafeFile() As String
-    Private Sub ListBox_DragDrop(ByVal sender As System.Object, _
+    Private Sub lbPlaylist_DragDrop(ByVal sender As System.Object, _
 ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             ' Both arrays hold the same full paths from the drop; the display name is derived from
@@ -32,7 +32,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
         End If
     End Sub
 
-    Private Sub del_s(ByVal sender As System.Object, _
+    Private Sub lbPlaylist_MouseDoubleClick(ByVal sender As System.Object, _
     ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbPlaylist.MouseDoubleClick
         Try
             mu_next.Enabled = True
@@ -63,7 +63,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub List2_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lbPlaylist.KeyDown
+    Private Sub lbPlaylist_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lbPlaylist.KeyDown
         dlength = lbPlaylist.Items.Count
         If e.KeyCode = Keys.Delete And dlength > 0 And lbPlaylist.SelectedIndex > -1 Then
 
@@ -78,14 +78,14 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
             lbPaths.Items.RemoveAt(lbPaths.SelectedIndex)
         End If
     End Sub
-    Private Sub ListBox_DragEnter(ByVal sender As System.Object, _
+    Private Sub lbPlaylist_DragEnter(ByVal sender As System.Object, _
     ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragEnter
 
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.All
         End If
     End Sub
-    Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub ConfirmClose(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim delqitem As MsgBoxResult
         If mu_confirm.Checked Then
             delqitem = MsgBox("Are you sure you want to close Classic Player?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Close?")
@@ -104,7 +104,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
             End
         End If
     End Sub
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         mu_mini.Checked = My.Settings.mini
         ' This setting decides whether closing asks for confirmation.
         mu_confirm.Checked = My.Settings.confirm
@@ -115,7 +115,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
 
         SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
     End Sub
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timerPlayer.Tick
+    Private Sub timerPlayer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timerPlayer.Tick
         dlength = lbPlaylist.Items.Count
         ' Auto-advance runs only when neither repeat nor loop is checked and the list has at least
         ' two entries.
@@ -181,7 +181,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
             End Try
         End If
     End Sub
-    Private Sub PlaySong_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_play.Click
+    Private Sub mu_play_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_play.Click
         mu_next.Enabled = True
         RemoveToolStripMenuItem.Enabled = True
         dlength = lbPlaylist.Items.Count
@@ -255,7 +255,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
             ToolStripStatusLabel2.Text = "No Songs Loaded"
         End If
     End Sub
-    Private Sub add_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AudioFileToolStripMenuItem.Click
+    Private Sub AudioFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AudioFileToolStripMenuItem.Click
         ' The FileOk handler adds the chosen files before ShowDialog returns, so the duplicate
         ' pass below sees them.
         OpenPlaylistDialog.ShowDialog()
@@ -291,7 +291,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub stp_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_pb.Click
+    Private Sub mu_pb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mu_pb.Click
         mu_next.Enabled = True
         RemoveToolStripMenuItem.Enabled = True
         dlength = lbPlaylist.Items.Count
@@ -339,7 +339,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub ListBox2_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbPlaylist.MouseClick
+    Private Sub lbPlaylist_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbPlaylist.MouseClick
         ' The clicked name's index selects the matching path in lbPaths, and that file is loaded
         ' at once.
         lbPlaylist.SelectedItem = lbPlaylist.SelectedItem
@@ -392,7 +392,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
         btnPlay.Enabled = False
 
     End Sub
-    Private Sub add_sic_clck(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VideoFileToolStripMenuItem.Click
+    Private Sub VideoFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VideoFileToolStripMenuItem.Click
         OpenPlaylistDialog.ShowDialog()
         Try
             For c = 0 To lbPlaylist.Items.Count - 1
