@@ -6,7 +6,7 @@ Namespace Classic_Player
 Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
-    Dim songSelect As Integer
+    Dim songCount As Integer
     Private Repeat As Boolean
     Private Muted As Boolean
     Private Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As Integer) As Integer
@@ -128,8 +128,8 @@ Partial Public Class Main
     End Sub
 
     Private Sub ShowFilePath(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbPlaylist.MouseDoubleClick
-        songSelect = lbPlaylist.Items.Count
-        If songSelect > 0 And lbPlaylist.SelectedIndex > -1 Then
+        songCount = lbPlaylist.Items.Count
+        If songCount > 0 And lbPlaylist.SelectedIndex > -1 Then
             Dim Index% = lbPlaylist.SelectedIndex
             lbPaths.SelectedIndex = Index%
             Try
@@ -207,9 +207,9 @@ Partial Public Class Main
         btnPause.Enabled = True
         timerPlayer.Enabled = True
         btnStop.Enabled = True
-        songSelect = lbPlaylist.Items.Count
+        songCount = lbPlaylist.Items.Count
         ' Needs a non-empty list and a selection. Otherwise only the button states change.
-        If songSelect > 0 And lbPlaylist.SelectedIndex > -1 Then
+        If songCount > 0 And lbPlaylist.SelectedIndex > -1 Then
             ' State 2 is Paused, so play() resumes from the current position. Any other state
             ' reassigns URL, which loads the selected track from its start.
             If AxWindowsMediaPlayer1.playState = 2 Then
@@ -521,13 +521,13 @@ Partial Public Class Main
             'Align it correctly
             Dim i As Integer = Screen.PrimaryScreen.WorkingArea.Width
             ' Top position that puts the window's bottom on the working area's bottom.
-            Dim porch As Integer = (Screen.PrimaryScreen.WorkingArea.Height - Me.Height)
+            Dim windowTop As Integer = (Screen.PrimaryScreen.WorkingArea.Height - Me.Height)
             ' Slides the window left one pixel per step from the right edge until its right side
             ' meets the working area's edge. With a 1920 px wide area and a 266 px form that is
             ' 266 steps.
             Do Until i = Screen.PrimaryScreen.WorkingArea.Width - Me.Width
                 i = i - 1
-                Me.Location = New Point(i, porch)
+                Me.Location = New Point(i, windowTop)
             Loop
             MiniMode.Text = "False"
         ElseIf MiniMode.Text = "False" Then

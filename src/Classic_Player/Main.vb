@@ -6,8 +6,8 @@ Partial Public Class Main
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
-    Dim Dlength As Integer
-    Dim Game_Started As Boolean
+    Dim dlength As Integer
+    Dim AutoAdvance As Boolean
     Dim fi As FileInfo
     Private Files() As String
     Private SafeFile() As String
@@ -21,8 +21,8 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
             For i As Integer = 0 To Files.Length - 1
                 fi = New FileInfo(SafeFile(i))
                 ' Drops the extension, whatever its length, e.g. "song.mp3" becomes "song".
-                Dim checkh As String = Path.GetFileNameWithoutExtension(fi.Name)
-                lbPlaylist.Items.Add(checkh)
+                Dim songName As String = Path.GetFileNameWithoutExtension(fi.Name)
+                lbPlaylist.Items.Add(songName)
             Next
             ' Paths are added after the names and in the same order, so index i names the same
             ' file in both lists.
@@ -86,15 +86,15 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
         End If
     End Sub
     Private Sub ConfirmClose(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Dim delqitem As MsgBoxResult
+        Dim answer As MsgBoxResult
         If mu_confirm.Checked Then
-            delqitem = MsgBox("Are you sure you want to close Classic Player?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Close?")
+            answer = MsgBox("Are you sure you want to close Classic Player?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Close?")
             ' 6 and 7 are the Yes and No values of MsgBoxResult. End stops the process at once
             ' without further form events.
-            If delqitem = 6 Then
+            If answer = 6 Then
                 CPNotifyIcon.Visible = False
                 End
-            ElseIf delqitem = 7 Then
+            ElseIf answer = 7 Then
                 ' Cancelling keeps the form open when the user answers No.
                 e.Cancel = True
             Else
@@ -110,7 +110,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
         mu_confirm.Checked = My.Settings.confirm
         ' The player always starts at full volume, whatever the volume bar shows.
         AxWindowsMediaPlayer1.settings.volume = 100
-        Game_Started = True
+        AutoAdvance = True
         btnPlay.Enabled = True
 
         SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
@@ -119,8 +119,8 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
         dlength = lbPlaylist.Items.Count
         ' Auto-advance runs only when neither repeat nor loop is checked and the list has at least
         ' two entries.
-        If Game_Started = True And rbTrack.Checked = False And rbPlaylist.Checked = False And dlength > 1 Then
-            Game_Started = True
+        If AutoAdvance = True And rbTrack.Checked = False And rbPlaylist.Checked = False And dlength > 1 Then
+            AutoAdvance = True
             Try
                 If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsStopped Then
                     ' On the last entry this index is out of range and throws; the empty Catch
@@ -134,9 +134,9 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
             End Try
         End If
         ' Repeat mode: when the track stops, the same path is reloaded so it plays again. Clearing
-        ' Game_Started keeps the last block from also advancing in this tick.
+        ' AutoAdvance keeps the last block from also advancing in this tick.
         If rbTrack.Checked = True And dlength > 0 Then
-            Game_Started = False
+            AutoAdvance = False
             Try
                 If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsStopped Then
                     lbPlaylist.SelectedIndex = lbPlaylist.SelectedIndex
@@ -145,13 +145,13 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
                     lbPaths.SelectedIndex = lbPaths.SelectedIndex
                     AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                 Else
-                    Game_Started = True
+                    AutoAdvance = True
                 End If
             Catch DontCare As Exception
             End Try
         End If
         If rbPlaylist.Checked = True And dlength > 0 Then
-            Game_Started = True
+            AutoAdvance = True
             ' Turns the count into the last index, e.g. 5 entries give 4, so the check below
             ' detects the end of the list.
             dlength = dlength - 1
@@ -163,13 +163,13 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
                     lbPaths.SelectedIndex = a
                     AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                 Else
-                    Game_Started = True
+                    AutoAdvance = True
                 End If
             Catch DontCare As Exception
             End Try
         End If
         ' Runs after the mode blocks in the same tick and sees the dlength they may have changed.
-        If Game_Started = True And dlength > 0 Then
+        If AutoAdvance = True And dlength > 0 Then
             Try
                 If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsStopped Then
                     lbPlaylist.SelectedIndex = lbPlaylist.SelectedIndex + 1
@@ -263,14 +263,14 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
             ' Compares display names pairwise and keeps the first occurrence, removing each later
             ' match from the end back, so a removal shifts no entry that is still to be compared.
             For s = 0 To lbPlaylist.Items.Count - 1
-                Dim ckch As String = lbPlaylist.Items(s)
+                Dim songName As String = lbPlaylist.Items(s)
                 Try
                     For r = lbPlaylist.Items.Count - 1 To s + 1 Step -1
-                        If lbPlaylist.Items(r) = ckch Then
-                            Dim chktitle As String = "Already Added - " & lbPlaylist.Items(r)
+                        If lbPlaylist.Items(r) = songName Then
+                            Dim alreadyAdded As String = "Already Added - " & lbPlaylist.Items(r)
                             lbPlaylist.Items.RemoveAt(r)
                             lbPaths.Items.RemoveAt(r)
-                            MsgBox("The file: " & chktitle & ", can only be added once!", MsgBoxStyle.Exclamation)
+                            MsgBox("The file: " & alreadyAdded & ", can only be added once!", MsgBoxStyle.Exclamation)
                         End If
                     Next
                 Catch oops As Exception
@@ -396,14 +396,14 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
         OpenPlaylistDialog.ShowDialog()
         Try
             For c = 0 To lbPlaylist.Items.Count - 1
-                Dim ckch As String = lbPlaylist.Items(c)
+                Dim songName As String = lbPlaylist.Items(c)
                 Try
                     For m = lbPlaylist.Items.Count - 1 To c + 1 Step -1
-                        If lbPlaylist.Items(m) = ckch Then
-                            Dim chkfile As String = "Already Added - " & lbPlaylist.Items(m)
+                        If lbPlaylist.Items(m) = songName Then
+                            Dim alreadyAdded As String = "Already Added - " & lbPlaylist.Items(m)
                             lbPlaylist.Items.RemoveAt(m)
                             lbPaths.Items.RemoveAt(m)
-                            MsgBox("The file: " & chkfile & ", can only be added once!", MsgBoxStyle.Exclamation)
+                            MsgBox("The file: " & alreadyAdded & ", can only be added once!", MsgBoxStyle.Exclamation)
                         End If
                     Next
                 Catch ex As Exception
