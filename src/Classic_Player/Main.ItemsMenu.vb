@@ -12,14 +12,12 @@ Partial Public Class Main
         If lbPlaylist.Items.Count = 0 Then
             PlaylistToolStripMenuItem.Enabled = False
             ClearToolStripMenuItem.Enabled = False
-            ClearToolStripMenuItem.Enabled = False
         Else
             PlaylistToolStripMenuItem.Enabled = True
             ClearToolStripMenuItem.Enabled = True
-            ClearToolStripMenuItem.Enabled = True
         End If
         ' Entries acting on a single item need a selection. A list with items but nothing selected
-        ' keeps Save and both clear entries enabled while these stay off.
+        ' keeps the Playlist and Clear Playlist entries enabled while these stay off.
         If lbPlaylist.SelectedItems.Count = 0 Then
             PlayToolStripMenuItem.Enabled = False
             RemoveToolStripMenuItem.Enabled = False

@@ -54,8 +54,7 @@ Partial Public Class Main
             'nothing :)
         End Try
         ' Runs outside the Try so the "Stopped" text is still set when the block above threw.
-        ' State 1 is Stopped, as in the PlayStateChange mapping.
-        If AxWindowsMediaPlayer1.playState = 1 Then
+        If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsStopped Then
             lblSonginfo.Text = "Stopped"
         End If
     End Sub
@@ -82,8 +81,7 @@ Partial Public Class Main
         Try
             If lbPlaylist.SelectedIndex > 0 Then
                 lbPlaylist.SelectedIndex = lbPlaylist.SelectedIndex - 1
-                Dim Index% = lbPlaylist.SelectedIndex
-                lbPaths.SelectedIndex = Index%
+                lbPaths.SelectedIndex = lbPlaylist.SelectedIndex
                 ' lbPaths must stay aligned index for index with lbPlaylist, because the path
                 ' played is read from lbPaths at the visible selection's index.
                 AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
@@ -99,8 +97,7 @@ Partial Public Class Main
             ' On the last item, index + 1 is past the end and the setter throws. The catch leaves
             ' the current track playing.
             lbPlaylist.SelectedIndex = lbPlaylist.SelectedIndex + 1
-            Dim Index% = lbPlaylist.SelectedIndex
-            lbPaths.SelectedIndex = Index%
+            lbPaths.SelectedIndex = lbPlaylist.SelectedIndex
             AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
             timerSeekBar.Enabled = True
         Catch ex As Exception
@@ -130,8 +127,7 @@ Partial Public Class Main
     Private Sub ShowFilePath(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbPlaylist.MouseDoubleClick
         songCount = lbPlaylist.Items.Count
         If songCount > 0 And lbPlaylist.SelectedIndex > -1 Then
-            Dim Index% = lbPlaylist.SelectedIndex
-            lbPaths.SelectedIndex = Index%
+            lbPaths.SelectedIndex = lbPlaylist.SelectedIndex
             Try
                 ' Shows the path of the player's current media. When nothing is loaded,
                 ' currentMedia is Nothing and the catch shows the error box.
@@ -210,15 +206,14 @@ Partial Public Class Main
         songCount = lbPlaylist.Items.Count
         ' Needs a non-empty list and a selection. Otherwise only the button states change.
         If songCount > 0 And lbPlaylist.SelectedIndex > -1 Then
-            ' State 2 is Paused, so play() resumes from the current position. Any other state
+            ' When paused, play() resumes from the current position. Any other state
             ' reassigns URL, which loads the selected track from its start.
-            If AxWindowsMediaPlayer1.playState = 2 Then
+            If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPaused Then
                 AxWindowsMediaPlayer1.Ctlcontrols.play()
                 btnNext.Enabled = True
                 btnPause.Enabled = True
             Else
-                Dim Index% = lbPlaylist.SelectedIndex
-                lbPaths.SelectedIndex = Index%
+                lbPaths.SelectedIndex = lbPlaylist.SelectedIndex
                 AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                 btnNext.Enabled = True
                 timerSeekBar.Enabled = True
@@ -239,7 +234,6 @@ Partial Public Class Main
         AxWindowsMediaPlayer1.Ctlcontrols.stop()
         timerPlayer.Enabled = False
         btnPause.Enabled = False
-        btnPause.Enabled = False
         btnNext.Enabled = False
     End Sub
 
@@ -251,8 +245,7 @@ Partial Public Class Main
             ' Same step as btnnext. Past the last item the setter throws and the catch ends the
             ' tick with nothing changed.
             lbPlaylist.SelectedIndex = lbPlaylist.SelectedIndex + 1
-            Dim Index% = lbPlaylist.SelectedIndex
-            lbPaths.SelectedIndex = Index%
+            lbPaths.SelectedIndex = lbPlaylist.SelectedIndex
             AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
             timerSeekBar.Enabled = True
         Catch ex As Exception
@@ -265,8 +258,7 @@ Partial Public Class Main
             ' The > 0 guard keeps the first item from stepping to index -1.
             If lbPlaylist.SelectedIndex > 0 Then
                 lbPlaylist.SelectedIndex = lbPlaylist.SelectedIndex - 1
-                Dim Index% = lbPlaylist.SelectedIndex
-                lbPaths.SelectedIndex = Index%
+                lbPaths.SelectedIndex = lbPlaylist.SelectedIndex
                 AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                 timerSeekBar.Enabled = True
             End If
@@ -500,7 +492,7 @@ Partial Public Class Main
 #Region "Notify Icon Stuff"
     Private Sub CPNotifyIcon_MouseMove(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CPNotifyIcon.MouseMove
         Try
-            If AxWindowsMediaPlayer1.playState = 3 Then
+            If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying Then
                 ' NotifyIcon.Text is limited to 63 characters in .NET Framework, and longer text
                 ' throws. A long track name ends in the empty catch and keeps the old tooltip.
                 CPNotifyIcon.Text = "Now Playing:" & vbNewLine & AxWindowsMediaPlayer1.currentMedia.name

@@ -48,10 +48,9 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
                     mu_pause.Enabled = True
                 Else
                     Try
-                        Dim b As Integer = lbPlaylist.SelectedIndex
                         ' Copying the index into lbPaths makes SelectedItem the full path the
                         ' player needs.
-                        lbPaths.SelectedIndex = b
+                        lbPaths.SelectedIndex = lbPlaylist.SelectedIndex
                         AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                         CPNotifyIcon.Text = "Now Playing: " + (AxWindowsMediaPlayer1.currentMedia.name)
                         btnPlay.Enabled = True
@@ -67,8 +66,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
         dlength = lbPlaylist.Items.Count
         If e.KeyCode = Keys.Delete And dlength > 0 And lbPlaylist.SelectedIndex > -1 Then
 
-            Dim g As Integer = lbPlaylist.SelectedIndex
-            lbPaths.SelectedIndex = g
+            lbPaths.SelectedIndex = lbPlaylist.SelectedIndex
             ' lbPlaylist (display names) and lbPaths (full paths) are parallel lists, so every
             ' removal must hit the same index in both or later selections will load the wrong
             ' file.
@@ -89,12 +87,11 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
         Dim answer As MsgBoxResult
         If mu_confirm.Checked Then
             answer = MsgBox("Are you sure you want to close Classic Player?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Close?")
-            ' 6 and 7 are the Yes and No values of MsgBoxResult. End stops the process at once
-            ' without further form events.
-            If answer = 6 Then
+            ' End stops the process at once without further form events.
+            If answer = MsgBoxResult.Yes Then
                 CPNotifyIcon.Visible = False
                 End
-            ElseIf answer = 7 Then
+            ElseIf answer = MsgBoxResult.No Then
                 ' Cancelling keeps the form open when the user answers No.
                 e.Cancel = True
             Else
@@ -120,14 +117,12 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
         ' Auto-advance runs only when neither repeat nor loop is checked and the list has at least
         ' two entries.
         If AutoAdvance = True And rbTrack.Checked = False And rbPlaylist.Checked = False And dlength > 1 Then
-            AutoAdvance = True
             Try
                 If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsStopped Then
                     ' On the last entry this index is out of range and throws; the empty Catch
                     ' leaves playback stopped at the end of the list.
                     lbPlaylist.SelectedIndex = lbPlaylist.SelectedIndex + 1
-                    Dim b As Integer = lbPlaylist.SelectedIndex
-                    lbPaths.SelectedIndex = b
+                    lbPaths.SelectedIndex = lbPlaylist.SelectedIndex
                     AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                 End If
             Catch DontCare As Exception
@@ -139,10 +134,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
             AutoAdvance = False
             Try
                 If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsStopped Then
-                    lbPlaylist.SelectedIndex = lbPlaylist.SelectedIndex
-                    Dim c As Integer = lbPlaylist.SelectedIndex
-                    lbPaths.SelectedIndex = c
-                    lbPaths.SelectedIndex = lbPaths.SelectedIndex
+                    lbPaths.SelectedIndex = lbPlaylist.SelectedIndex
                     AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                 Else
                     AutoAdvance = True
@@ -159,8 +151,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
                 ' Loop mode: only stopping on the last entry wraps back to the first.
                 If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsStopped And lbPlaylist.SelectedIndex = dlength Then
                     lbPlaylist.SelectedIndex = 0
-                    Dim a As Integer = lbPlaylist.SelectedIndex
-                    lbPaths.SelectedIndex = a
+                    lbPaths.SelectedIndex = lbPlaylist.SelectedIndex
                     AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                 Else
                     AutoAdvance = True
@@ -173,8 +164,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
             Try
                 If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsStopped Then
                     lbPlaylist.SelectedIndex = lbPlaylist.SelectedIndex + 1
-                    Dim d As Integer = lbPlaylist.SelectedIndex
-                    lbPaths.SelectedIndex = d
+                    lbPaths.SelectedIndex = lbPlaylist.SelectedIndex
                     AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                 End If
             Catch DontCare As Exception
@@ -191,8 +181,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
                 btnPlay.Enabled = True
                 mu_pause.Enabled = True
             Else
-                Dim a As Integer = lbPlaylist.SelectedIndex
-                lbPaths.SelectedIndex = a
+                lbPaths.SelectedIndex = lbPlaylist.SelectedIndex
                 AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                 btnPlay.Enabled = True
                 mu_play.Enabled = False
@@ -207,8 +196,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
     Private Sub del_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveToolStripMenuItem.Click
         dlength = lbPlaylist.Items.Count
         If dlength > 0 And lbPlaylist.SelectedIndex > -1 Then
-            Dim b As Integer = lbPlaylist.SelectedIndex
-            lbPaths.SelectedIndex = b
+            lbPaths.SelectedIndex = lbPlaylist.SelectedIndex
             lbPaths.Items.RemoveAt(lbPaths.SelectedIndex)
             lbPlaylist.Items.RemoveAt(lbPlaylist.SelectedIndex)
             RemoveToolStripMenuItem.Enabled = False
@@ -231,8 +219,6 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
             mu_next.Enabled = False
             PreviousPlaylistToolStripMenuItem.Enabled = False
             HelpToolStripMenuItem.Enabled = False
-            mu_play.Enabled = False
-            mu_next.Enabled = False
             sSeekBar.Value = 0
             sSeekBar.Enabled = False
             ShuffleToolStripMenuItem.Enabled = False
@@ -301,8 +287,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
                 btnPlay.Enabled = True
                 mu_pause.Enabled = True
             Else
-                Dim a As Integer = lbPlaylist.SelectedIndex
-                lbPaths.SelectedIndex = a
+                lbPaths.SelectedIndex = lbPlaylist.SelectedIndex
                 AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                 btnPlay.Enabled = True
                 mu_play.Enabled = False
@@ -321,8 +306,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
             ' Past the last entry this throws, and the Catch leaves the current track and
             ' selection unchanged.
             lbPlaylist.SelectedIndex += 1
-            Dim a As Integer = lbPlaylist.SelectedIndex
-            lbPaths.SelectedIndex = a
+            lbPaths.SelectedIndex = lbPlaylist.SelectedIndex
             AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
         Catch ex As Exception
         End Try
@@ -332,8 +316,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
             ' The guard keeps the index from going below the first entry.
             If lbPlaylist.SelectedIndex > 0 Then
                 lbPlaylist.SelectedIndex -= 1
-                Dim a As Integer = lbPlaylist.SelectedIndex
-                lbPaths.SelectedIndex = a
+                lbPaths.SelectedIndex = lbPlaylist.SelectedIndex
                 AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
             End If
         Catch ex As Exception
@@ -343,8 +326,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
         ' The clicked name's index selects the matching path in lbPaths, and that file is loaded
         ' at once.
         lbPlaylist.SelectedItem = lbPlaylist.SelectedItem
-        Dim a As Integer = lbPlaylist.SelectedIndex
-        lbPaths.SelectedIndex = a
+        lbPaths.SelectedIndex = lbPlaylist.SelectedIndex
         AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
     End Sub
     ''' <summary>
@@ -366,8 +348,7 @@ ByVal e As System.Windows.Forms.DragEventArgs) Handles lbPlaylist.DragDrop
                 btnPlay.Enabled = True
                 mu_pause.Enabled = True
             Else
-                Dim a As Integer = lbPlaylist.SelectedIndex
-                lbPaths.SelectedIndex = a
+                lbPaths.SelectedIndex = lbPlaylist.SelectedIndex
                 AxWindowsMediaPlayer1.URL = lbPaths.SelectedItem
                 btnPlay.Enabled = True
                 mu_play.Enabled = False
